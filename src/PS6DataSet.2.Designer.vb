@@ -1,0 +1,476 @@
+Partial Public Class PS6DataSet
+    Inherits Global.System.Data.DataSet
+    
+    Partial Public Class SourceDataTable
+        Inherits Global.System.Data.TypedTableBase(Of SourceRow)
+        
+        <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Event SourceRowDeleted As SourceRowChangeEventHandler
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Sub AddSourceRow(ByVal row As SourceRow)
+            Me.Rows.Add(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overloads Function AddSourceRow( _
+                    ByVal Description As String,  _
+                    ByVal Manufacturer As String,  _
+                    ByVal ANSILampCode As String,  _
+                    ByVal MfgRatedLumens As Single,  _
+                    ByVal CalcLumens As Single,  _
+                    ByVal MfgRatedWatts As Single,  _
+                    ByVal PolarMinDeg As Single,  _
+                    ByVal PolarMaxDeg As Single,  _
+                    ByVal PolarIncrementDeg As Single,  _
+                    ByVal AzimuthMinDeg As Single,  _
+                    ByVal AzimuthMaxDeg As Single,  _
+                    ByVal AzimuthIncrementDeg As Single,  _
+                    ByVal SymetricalFlg As Boolean,  _
+                    ByVal ReverseAzimuthFlg As Boolean,  _
+                    ByVal ScanOrder As Short,  _
+                    ByVal LensSetName As String,  _
+                    ByVal CameraDistanceMM As Single,  _
+                    ByVal PhotometerUsed As Boolean,  _
+                    ByVal PhotometerDistance As Single,  _
+                    ByVal PixelsPerMeterX As Single,  _
+                    ByVal PixelsPerMeterY As Single,  _
+                    ByVal OriginalPixelsCols As Integer,  _
+                    ByVal OriginalPixelsRows As Integer,  _
+                    ByVal CursorPixelCol As Integer,  _
+                    ByVal CursorPixelRow As Integer,  _
+                    ByVal StrobeFlg As Boolean,  _
+                    ByVal PictureQuality As Short,  _
+                    ByVal Type As String,  _
+                    ByVal Wattage As Double,  _
+                    ByVal AgeHours As Short,  _
+                    ByVal ModelNumber As String,  _
+                    ByVal SerialNumber As String,  _
+                    ByVal Current As Single,  _
+                    ByVal Voltage As Single,  _
+                    ByVal Units As Short,  _
+                    ByVal LightType As Integer,  _
+                    ByVal GoniOrientation As Byte,  _
+                    ByVal NDFilterSetting As Single,  _
+                    ByVal CameraExposure As Integer,  _
+                    ByVal CameraClipBegX As Integer,  _
+                    ByVal CameraClipBegY As Integer,  _
+                    ByVal CameraClipEndX As Integer,  _
+                    ByVal CameraClipEndY As Integer,  _
+                    ByVal CharacterizedDate As Date,  _
+                    ByVal MirrorAdjacentFlg As Boolean,  _
+                    ByVal LastChangedDate As Date,  _
+                    ByVal LightContentUnit As Short,  _
+                    ByVal FluxScale As Double,  _
+                    ByVal FluxScaleMethod As Short,  _
+                    ByVal SphereLumens As Single,  _
+                    ByVal SIG300Horizontal As Boolean,  _
+                    ByVal SIG300HorizontalBaseAngle As Single) As SourceRow
+            Dim rowSourceRow As SourceRow = CType(Me.NewRow,SourceRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, Description, Manufacturer, ANSILampCode, MfgRatedLumens, CalcLumens, MfgRatedWatts, PolarMinDeg, PolarMaxDeg, PolarIncrementDeg, AzimuthMinDeg, AzimuthMaxDeg, AzimuthIncrementDeg, SymetricalFlg, ReverseAzimuthFlg, ScanOrder, LensSetName, CameraDistanceMM, PhotometerUsed, PhotometerDistance, PixelsPerMeterX, PixelsPerMeterY, OriginalPixelsCols, OriginalPixelsRows, CursorPixelCol, CursorPixelRow, StrobeFlg, PictureQuality, Type, Wattage, AgeHours, ModelNumber, SerialNumber, Current, Voltage, Units, LightType, GoniOrientation, NDFilterSetting, CameraExposure, CameraClipBegX, CameraClipBegY, CameraClipEndX, CameraClipEndY, CharacterizedDate, MirrorAdjacentFlg, LastChangedDate, LightContentUnit, FluxScale, FluxScaleMethod, SphereLumens, SIG300Horizontal, SIG300HorizontalBaseAngle}
+            rowSourceRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowSourceRow)
+            Return rowSourceRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function FindBySourceID(ByVal SourceID As Integer) As SourceRow
+            Return CType(Me.Rows.Find(New Object() {SourceID}),SourceRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Overrides Function Clone() As Global.System.Data.DataTable
+            Dim cln As SourceDataTable = CType(MyBase.Clone,SourceDataTable)
+            cln.InitVars
+            Return cln
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
+            Return New SourceDataTable()
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub InitVars()
+            Me.columnSourceID = MyBase.Columns("SourceID")
+            Me.columnDescription = MyBase.Columns("Description")
+            Me.columnManufacturer = MyBase.Columns("Manufacturer")
+            Me.columnANSILampCode = MyBase.Columns("ANSILampCode")
+            Me.columnMfgRatedLumens = MyBase.Columns("MfgRatedLumens")
+            Me.columnCalcLumens = MyBase.Columns("CalcLumens")
+            Me.columnMfgRatedWatts = MyBase.Columns("MfgRatedWatts")
+            Me.columnPolarMinDeg = MyBase.Columns("PolarMinDeg")
+            Me.columnPolarMaxDeg = MyBase.Columns("PolarMaxDeg")
+            Me.columnPolarIncrementDeg = MyBase.Columns("PolarIncrementDeg")
+            Me.columnAzimuthMinDeg = MyBase.Columns("AzimuthMinDeg")
+            Me.columnAzimuthMaxDeg = MyBase.Columns("AzimuthMaxDeg")
+            Me.columnAzimuthIncrementDeg = MyBase.Columns("AzimuthIncrementDeg")
+            Me.columnSymetricalFlg = MyBase.Columns("SymetricalFlg")
+            Me.columnReverseAzimuthFlg = MyBase.Columns("ReverseAzimuthFlg")
+            Me.columnScanOrder = MyBase.Columns("ScanOrder")
+            Me.columnLensSetName = MyBase.Columns("LensSetName")
+            Me.columnCameraDistanceMM = MyBase.Columns("CameraDistanceMM")
+            Me.columnPhotometerUsed = MyBase.Columns("PhotometerUsed")
+            Me.columnPhotometerDistance = MyBase.Columns("PhotometerDistance")
+            Me.columnPixelsPerMeterX = MyBase.Columns("PixelsPerMeterX")
+            Me.columnPixelsPerMeterY = MyBase.Columns("PixelsPerMeterY")
+            Me.columnOriginalPixelsCols = MyBase.Columns("OriginalPixelsCols")
+            Me.columnOriginalPixelsRows = MyBase.Columns("OriginalPixelsRows")
+            Me.columnCursorPixelCol = MyBase.Columns("CursorPixelCol")
+            Me.columnCursorPixelRow = MyBase.Columns("CursorPixelRow")
+            Me.columnStrobeFlg = MyBase.Columns("StrobeFlg")
+            Me.columnPictureQuality = MyBase.Columns("PictureQuality")
+            Me.columnType = MyBase.Columns("Type")
+            Me.columnWattage = MyBase.Columns("Wattage")
+            Me.columnAgeHours = MyBase.Columns("AgeHours")
+            Me.columnModelNumber = MyBase.Columns("ModelNumber")
+            Me.columnSerialNumber = MyBase.Columns("SerialNumber")
+            Me.columnCurrent = MyBase.Columns("Current")
+            Me.columnVoltage = MyBase.Columns("Voltage")
+            Me.columnUnits = MyBase.Columns("Units")
+            Me.columnLightType = MyBase.Columns("LightType")
+            Me.columnGoniOrientation = MyBase.Columns("GoniOrientation")
+            Me.columnNDFilterSetting = MyBase.Columns("NDFilterSetting")
+            Me.columnCameraExposure = MyBase.Columns("CameraExposure")
+            Me.columnCameraClipBegX = MyBase.Columns("CameraClipBegX")
+            Me.columnCameraClipBegY = MyBase.Columns("CameraClipBegY")
+            Me.columnCameraClipEndX = MyBase.Columns("CameraClipEndX")
+            Me.columnCameraClipEndY = MyBase.Columns("CameraClipEndY")
+            Me.columnCharacterizedDate = MyBase.Columns("CharacterizedDate")
+            Me.columnMirrorAdjacentFlg = MyBase.Columns("MirrorAdjacentFlg")
+            Me.columnLastChangedDate = MyBase.Columns("LastChangedDate")
+            Me.columnLightContentUnit = MyBase.Columns("LightContentUnit")
+            Me.columnFluxScale = MyBase.Columns("FluxScale")
+            Me.columnFluxScaleMethod = MyBase.Columns("FluxScaleMethod")
+            Me.columnSphereLumens = MyBase.Columns("SphereLumens")
+            Me.columnSIG300Horizontal = MyBase.Columns("SIG300Horizontal")
+            Me.columnSIG300HorizontalBaseAngle = MyBase.Columns("SIG300HorizontalBaseAngle")
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitClass()
+            Me.columnSourceID = New Global.System.Data.DataColumn("SourceID", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSourceID)
+            Me.columnDescription = New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDescription)
+            Me.columnManufacturer = New Global.System.Data.DataColumn("Manufacturer", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnManufacturer)
+            Me.columnANSILampCode = New Global.System.Data.DataColumn("ANSILampCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnANSILampCode)
+            Me.columnMfgRatedLumens = New Global.System.Data.DataColumn("MfgRatedLumens", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMfgRatedLumens)
+            Me.columnCalcLumens = New Global.System.Data.DataColumn("CalcLumens", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCalcLumens)
+            Me.columnMfgRatedWatts = New Global.System.Data.DataColumn("MfgRatedWatts", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMfgRatedWatts)
+            Me.columnPolarMinDeg = New Global.System.Data.DataColumn("PolarMinDeg", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPolarMinDeg)
+            Me.columnPolarMaxDeg = New Global.System.Data.DataColumn("PolarMaxDeg", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPolarMaxDeg)
+            Me.columnPolarIncrementDeg = New Global.System.Data.DataColumn("PolarIncrementDeg", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPolarIncrementDeg)
+            Me.columnAzimuthMinDeg = New Global.System.Data.DataColumn("AzimuthMinDeg", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAzimuthMinDeg)
+            Me.columnAzimuthMaxDeg = New Global.System.Data.DataColumn("AzimuthMaxDeg", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAzimuthMaxDeg)
+            Me.columnAzimuthIncrementDeg = New Global.System.Data.DataColumn("AzimuthIncrementDeg", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAzimuthIncrementDeg)
+            Me.columnSymetricalFlg = New Global.System.Data.DataColumn("SymetricalFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSymetricalFlg)
+            Me.columnReverseAzimuthFlg = New Global.System.Data.DataColumn("ReverseAzimuthFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnReverseAzimuthFlg)
+            Me.columnScanOrder = New Global.System.Data.DataColumn("ScanOrder", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnScanOrder)
+            Me.columnLensSetName = New Global.System.Data.DataColumn("LensSetName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLensSetName)
+            Me.columnCameraDistanceMM = New Global.System.Data.DataColumn("CameraDistanceMM", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCameraDistanceMM)
+            Me.columnPhotometerUsed = New Global.System.Data.DataColumn("PhotometerUsed", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPhotometerUsed)
+            Me.columnPhotometerDistance = New Global.System.Data.DataColumn("PhotometerDistance", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPhotometerDistance)
+            Me.columnPixelsPerMeterX = New Global.System.Data.DataColumn("PixelsPerMeterX", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPixelsPerMeterX)
+            Me.columnPixelsPerMeterY = New Global.System.Data.DataColumn("PixelsPerMeterY", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPixelsPerMeterY)
+            Me.columnOriginalPixelsCols = New Global.System.Data.DataColumn("OriginalPixelsCols", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOriginalPixelsCols)
+            Me.columnOriginalPixelsRows = New Global.System.Data.DataColumn("OriginalPixelsRows", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnOriginalPixelsRows)
+            Me.columnCursorPixelCol = New Global.System.Data.DataColumn("CursorPixelCol", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCursorPixelCol)
+            Me.columnCursorPixelRow = New Global.System.Data.DataColumn("CursorPixelRow", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCursorPixelRow)
+            Me.columnStrobeFlg = New Global.System.Data.DataColumn("StrobeFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStrobeFlg)
+            Me.columnPictureQuality = New Global.System.Data.DataColumn("PictureQuality", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPictureQuality)
+            Me.columnType = New Global.System.Data.DataColumn("Type", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnType)
+            Me.columnWattage = New Global.System.Data.DataColumn("Wattage", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnWattage)
+            Me.columnAgeHours = New Global.System.Data.DataColumn("AgeHours", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAgeHours)
+            Me.columnModelNumber = New Global.System.Data.DataColumn("ModelNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnModelNumber)
+            Me.columnSerialNumber = New Global.System.Data.DataColumn("SerialNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSerialNumber)
+            Me.columnCurrent = New Global.System.Data.DataColumn("Current", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCurrent)
+            Me.columnVoltage = New Global.System.Data.DataColumn("Voltage", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnVoltage)
+            Me.columnUnits = New Global.System.Data.DataColumn("Units", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnUnits)
+            Me.columnLightType = New Global.System.Data.DataColumn("LightType", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLightType)
+            Me.columnGoniOrientation = New Global.System.Data.DataColumn("GoniOrientation", GetType(Byte), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGoniOrientation)
+            Me.columnNDFilterSetting = New Global.System.Data.DataColumn("NDFilterSetting", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNDFilterSetting)
+            Me.columnCameraExposure = New Global.System.Data.DataColumn("CameraExposure", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCameraExposure)
+            Me.columnCameraClipBegX = New Global.System.Data.DataColumn("CameraClipBegX", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCameraClipBegX)
+            Me.columnCameraClipBegY = New Global.System.Data.DataColumn("CameraClipBegY", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCameraClipBegY)
+            Me.columnCameraClipEndX = New Global.System.Data.DataColumn("CameraClipEndX", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCameraClipEndX)
+            Me.columnCameraClipEndY = New Global.System.Data.DataColumn("CameraClipEndY", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCameraClipEndY)
+            Me.columnCharacterizedDate = New Global.System.Data.DataColumn("CharacterizedDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCharacterizedDate)
+            Me.columnMirrorAdjacentFlg = New Global.System.Data.DataColumn("MirrorAdjacentFlg", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMirrorAdjacentFlg)
+            Me.columnLastChangedDate = New Global.System.Data.DataColumn("LastChangedDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastChangedDate)
+            Me.columnLightContentUnit = New Global.System.Data.DataColumn("LightContentUnit", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLightContentUnit)
+            Me.columnFluxScale = New Global.System.Data.DataColumn("FluxScale", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFluxScale)
+            Me.columnFluxScaleMethod = New Global.System.Data.DataColumn("FluxScaleMethod", GetType(Short), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFluxScaleMethod)
+            Me.columnSphereLumens = New Global.System.Data.DataColumn("SphereLumens", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSphereLumens)
+            Me.columnSIG300Horizontal = New Global.System.Data.DataColumn("SIG300Horizontal", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSIG300Horizontal)
+            Me.columnSIG300HorizontalBaseAngle = New Global.System.Data.DataColumn("SIG300HorizontalBaseAngle", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnSIG300HorizontalBaseAngle)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnANSILampCode}, false))
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint2", New Global.System.Data.DataColumn() {Me.columnSourceID}, true))
+            Me.columnSourceID.AutoIncrement = true
+            Me.columnSourceID.AutoIncrementSeed = -1
+            Me.columnSourceID.AutoIncrementStep = -1
+            Me.columnSourceID.AllowDBNull = false
+            Me.columnSourceID.ReadOnly = true
+            Me.columnSourceID.Unique = true
+            Me.columnDescription.MaxLength = 4000
+            Me.columnManufacturer.MaxLength = 50
+            Me.columnANSILampCode.Unique = true
+            Me.columnANSILampCode.MaxLength = 15
+            Me.columnLensSetName.MaxLength = 30
+            Me.columnType.MaxLength = 30
+            Me.columnModelNumber.MaxLength = 30
+            Me.columnSerialNumber.MaxLength = 30
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Function NewSourceRow() As SourceRow
+            Return CType(Me.NewRow,SourceRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
+            Return New SourceRow(builder)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Function GetRowType() As Global.System.Type
+            Return GetType(SourceRow)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanged(e)
+            If (Not (Me.SourceRowChangedEvent) Is Nothing) Then
+                RaiseEvent SourceRowChanged(Me, New SourceRowChangeEvent(CType(e.Row,SourceRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowChanging(e)
+            If (Not (Me.SourceRowChangingEvent) Is Nothing) Then
+                RaiseEvent SourceRowChanging(Me, New SourceRowChangeEvent(CType(e.Row,SourceRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleted(e)
+            If (Not (Me.SourceRowDeletedEvent) Is Nothing) Then
+                RaiseEvent SourceRowDeleted(Me, New SourceRowChangeEvent(CType(e.Row,SourceRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
+            MyBase.OnRowDeleting(e)
+            If (Not (Me.SourceRowDeletingEvent) Is Nothing) Then
+                RaiseEvent SourceRowDeleting(Me, New SourceRowChangeEvent(CType(e.Row,SourceRow), e.Action))
+            End If
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub RemoveSourceRow(ByVal row As SourceRow)
+            Me.Rows.Remove(row)
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
+            Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
+            Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
+            Dim ds As PS6DataSet = New PS6DataSet()
+            Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any1.Namespace = "http://www.w3.org/2001/XMLSchema"
+            any1.MinOccurs = New Decimal(0)
+            any1.MaxOccurs = Decimal.MaxValue
+            any1.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any1)
+            Dim any2 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
+            any2.Namespace = "urn:schemas-microsoft-com:xml-diffgram-v1"
+            any2.MinOccurs = New Decimal(1)
+            any2.ProcessContents = Global.System.Xml.Schema.XmlSchemaContentProcessing.Lax
+            sequence.Items.Add(any2)
+            Dim attribute1 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute1.Name = "namespace"
+            attribute1.FixedValue = ds.Namespace
+            type.Attributes.Add(attribute1)
+            Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute()
+            attribute2.Name = "tableTypeName"
+            attribute2.FixedValue = "SourceDataTable"
+            type.Attributes.Add(attribute2)
+            type.Particle = sequence
+            Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
+            If xs.Contains(dsSchema.TargetNamespace) Then
+                Dim s1 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Dim s2 As Global.System.IO.MemoryStream = New Global.System.IO.MemoryStream()
+                Try 
+                    Dim schema As Global.System.Xml.Schema.XmlSchema = Nothing
+                    dsSchema.Write(s1)
+                    Dim schemas As Global.System.Collections.IEnumerator = xs.Schemas(dsSchema.TargetNamespace).GetEnumerator
+                    Do While schemas.MoveNext
+                        schema = CType(schemas.Current,Global.System.Xml.Schema.XmlSchema)
+                        s2.SetLength(0)
+                        schema.Write(s2)
+                        If (s1.Length = s2.Length) Then
+                            s1.Position = 0
+                            s2.Position = 0
+                            
+                            Do While ((s1.Position <> s1.Length)  _
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
+                                
+                                
+                            Loop
+                            If (s1.Position = s1.Length) Then
+                                Return type
+                            End If
+                        End If
+                        
+                    Loop
+                Finally
+                    If (Not (s1) Is Nothing) Then
+                        s1.Close
+                    End If
+                    If (Not (s2) Is Nothing) Then
+                        s2.Close
+                    End If
+                End Try
+            End If
+            xs.Add(dsSchema)
+            Return type
+        End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class SourceAlignmentImageDataTable
+        Inherits Global.System.Data.TypedTableBase(Of SourceAlignmentImageRow)
+        
+        Private columnSourceAlignmentImageID As Global.System.Data.DataColumn
+        
+        Private columnImageID As Global.System.Data.DataColumn
+        
+        Private columnAzimuthAngleDeg As Global.System.Data.DataColumn
+        
+        Private columnPolarAngleDeg As Global.System.Data.DataColumn
+        
+        Private columnPixelCols As Global.System.Data.DataColumn
+        
+        Private columnPixelRows As Global.System.Data.DataColumn
+        
+        Private columnCenterCol As Global.System.Data.DataColumn
+        
+        Private columnCenterRow As Global.System.Data.DataColumn
+        
+        Private columnDistanceMM As Global.System.Data.DataColumn
+        
+        Private columnLuxIlluminance As Global.System.Data.DataColumn
+        
+        Private columnImageSize As Global.System.Data.DataColumn
+        
+        Private columnImageType As Global.System.Data.DataColumn
+        
+        Private columnImage As Global.System.Data.DataColumn
+        
+        Private columnLastChangedDate As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "SourceAlignmentImage"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+    End Class
+    
+End Class
