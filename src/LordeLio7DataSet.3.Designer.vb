@@ -507,7 +507,7 @@ Partial Public Class LordeLio7DataSet
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
-        Public Sub AddRadarImageRow(ByVal row As RadarImageRow)
+        Public Overloads Sub AddRadarImageRow(ByVal row As RadarImageRow)
             Me.Rows.Add(row)
         End Sub
         

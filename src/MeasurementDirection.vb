@@ -99,7 +99,7 @@ Friend Class MeasurementDirection
     ''' <summary>
     ''' Index must be 0, 1 or 2. Any other value throws IndexOutOfRangeException from the array.
     ''' </summary>
-    Friend Property TristimulusIntensity(ByVal Index As Int32) As Single
+    Default Friend Property TristimulusIntensity(ByVal Index As Int32) As Single
         '
         '   Purpose:    to get/set the tristimulus intensity of the measurement
         '   0 = X

@@ -1,5 +1,5 @@
 Imports System.IO
-Imports SybeRio
+Imports RadiantCommon
 ''' <summary>
 ''' Writes the fixed ASAP header, then seven Singles (28 bytes) per ray. Only FluxY is stored,
 ''' whatever the ray color type.

@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Math
-Imports SybeRio
+Imports RadiantCommon
 
 
 ''' <summary>

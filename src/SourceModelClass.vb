@@ -1,9 +1,9 @@
 Imports System.Data.SqlServerCe
-Imports SybeRio
+Imports RadiantCommon
 Imports RayEngine.RayEngineModule
 Imports RayGenerator.RayGeneratorModule
-Imports SybeRio.MeasurementBase
-Imports SybeRio.SpectrometerMeasurement
+Imports RadiantCommon.MeasurementBase
+Imports RadiantCommon.SpectrometerMeasurement
 
 
 Class SourceModelClass
@@ -223,7 +223,7 @@ Class SourceModelClass
         ' When both counts are zero this is also True.
         SourceInfo.SpectralMeasurementIncluded = (gMeasurementTA.CountSpectra = gMeasurementTA.CountMeasurementImages)
         SourceInfo.NumMeasurement = gMeasurementTA.CountMeasurement()
-        SourceInfo.Watermark = RayGeneratorModule.gSourceModel.RS8SystemTableObj.getWatermark()
+        SourceInfo.Watermark = RayEngine.getWatermark(RayGeneratorModule.gSourceModel.RS8SystemTableObj)
     End Sub
 
     Private Sub ReadRS7SourceModelInfo()
@@ -633,7 +633,7 @@ Class SourceModelClass
                 Case Else
                     intensity.AzimuthXAngleDeg = rdrMeasurement.Item("AzimuthXAngleDeg")
                     intensity.InclinationAngleDeg = rdrMeasurement.Item("InclinationAngleDeg") 'Vector Azimuth to Horizontal Angle
-                    intensity.Direction = New Vector(rdrMeasurement.Item("VectorX"), rdrMeasurement.Item("VectorY"), rdrMeasurement.Item("VectorZ"))
+                    intensity.Direction = New Vector(CDbl(rdrMeasurement.Item("VectorX")), CDbl(rdrMeasurement.Item("VectorY")), CDbl(rdrMeasurement.Item("VectorZ")))
             End Select
 
             ' The MeasurementID is narrowed to UInt16 as the key. IDs above 65535 overflow, and a
