@@ -743,7 +743,7 @@ Partial Public Class RayEngine
         mRange.AzimuthXBegDeg = 0
         mRange.AzimuthXEndDeg = 360
         mNbrOfRaysToGenerate = 10000
-        mRayColorType = RayColorTypeEnum.TrisY
+        RayColorType = RayColorTypeEnum.TrisY
 
         mProSourceVer = ProSourveVer
     End Sub
