@@ -322,9 +322,8 @@ Module ModelMaker
         lumens += intensity(1) * solidAngle
 
         Dim image As New Measurement(images(0), images(1), images(2), CSng(scale))
-        Dim blob() As Byte = image.GetCompressedTristimulusArrays(CompressedFormat.rsCompressAll, 0)
         Dim values As Dictionary(Of String, Object) = RowValues(0, String.Format(CultureInfo.InvariantCulture, "Inclination {0} Azimuth {1}", inclination, azimuth),
-                                                                inclination, azimuth, blob, scale, mScanDate.AddSeconds(10 * sequence))
+                                                                inclination, azimuth, image, scale, mScanDate.AddSeconds(10 * sequence))
         values("ScanSortSeq") = sequence
         values("IntensityX") = intensity(0)
         values("IntensityY") = intensity(1)
@@ -376,8 +375,7 @@ Module ModelMaker
                     End If
                 Next
             Next
-            Dim blob() As Byte = New Measurement(image, image.Clone(), image.Clone(), 1.0F).GetCompressedTristimulusArrays(CompressedFormat.rsCompressAll, 0)
-            Dim values As Dictionary(Of String, Object) = RowValues(1, "Alignment " & inclination, inclination, 0, blob, 1, mScanDate)
+            Dim values As Dictionary(Of String, Object) = RowValues(1, "Alignment " & inclination, inclination, 0, New Measurement(image, image.Clone(), image.Clone(), 1.0F), 1, mScanDate)
             values("IntensityX") = sum * mPixelMM * mPixelMM
             values("IntensityY") = values("IntensityX")
             values("IntensityZ") = values("IntensityX")
@@ -390,7 +388,7 @@ Module ModelMaker
     ''' SIGMeasurement.WriteToDatabase writes for them (-1 marks the colour values absent).
     ''' </summary>
     Private Function RowValues(ByVal catagory As Integer, ByVal description As String, ByVal inclination As Double, ByVal azimuth As Double,
-                               ByVal blob() As Byte, ByVal trisScale As Double, ByVal measured As Date) As Dictionary(Of String, Object)
+                               ByVal image As Measurement, ByVal trisScale As Double, ByVal measured As Date) As Dictionary(Of String, Object)
         Dim t As Double = inclination * Math.PI / 180
         Dim p As Double = azimuth * Math.PI / 180
         Dim v As New Dictionary(Of String, Object)
@@ -402,12 +400,12 @@ Module ModelMaker
         v("PhotometricUnit") = CShort(PhotometricUnitType.IlluminanceLux)
         v("CoordinateSystem") = 0S
         v("Content") = 0S
-        v("NbrCols") = If(blob Is Nothing, 0, mSize)
-        v("NbrRows") = If(blob Is Nothing, 0, mSize)
-        v("CenterCol") = If(blob Is Nothing, 0, mSize \ 2)
-        v("CenterRow") = If(blob Is Nothing, 0, mSize \ 2)
-        v("ScaleFactorCol") = If(blob Is Nothing, 0, mPixelMM)
-        v("ScaleFactorRow") = If(blob Is Nothing, 0, mPixelMM)
+        v("NbrCols") = If(image Is Nothing, 0, mSize)
+        v("NbrRows") = If(image Is Nothing, 0, mSize)
+        v("CenterCol") = If(image Is Nothing, 0, mSize \ 2)
+        v("CenterRow") = If(image Is Nothing, 0, mSize \ 2)
+        v("ScaleFactorCol") = If(image Is Nothing, 0, mPixelMM)
+        v("ScaleFactorRow") = If(image Is Nothing, 0, mPixelMM)
         v("BinLevelCol") = 1S
         v("BinLevelRow") = 1S
         v("NbrAveraged") = 1S
@@ -419,10 +417,15 @@ Module ModelMaker
         v("VectorY") = Math.Sin(t) * Math.Sin(p)
         v("VectorZ") = Math.Cos(t)
         v("TrisScaleFactor") = trisScale
-        v("TrisY") = blob
+        ' One blob per channel (CompressionSaveType other than 7): the ray generator reads one channel at a time.
+        If image IsNot Nothing Then
+            v("TrisX") = image.GetCompressedTristimulusArray(MeasurementBase.TristimlusType.X, CompressedFormat.rsLZW, 0)
+            v("TrisY") = image.GetCompressedTristimulusArray(MeasurementBase.TristimlusType.Y, CompressedFormat.rsLZW, 0)
+            v("TrisZ") = image.GetCompressedTristimulusArray(MeasurementBase.TristimlusType.Z, CompressedFormat.rsLZW, 0)
+        End If
         v("CCDTemperature") = 20.0
         v("DigitizingSpeed") = 0
-        v("CompressionSaveType") = CInt(CompressedFormat.rsCompressAll)
+        v("CompressionSaveType") = CInt(CompressedFormat.rsLZW)
         v("SpecWavelengthBeg") = 0
         v("SpecWavelengthEnd") = 0
         v("SpecNbrWaveLengths") = 0
