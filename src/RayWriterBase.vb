@@ -288,9 +288,9 @@ Public MustInherit Class RayWriterBase
             Case RayEngine.RayColorTypeEnum.TrisY
                 theRay.FluxY = br.ReadSingle
             Case RayEngine.RayColorTypeEnum.TrisX
-                theRay.FluxX = br.ReadSingle
+                theRay.FluxX = br.ReadSingle : theRay.FluxY = theRay.FluxX
             Case RayEngine.RayColorTypeEnum.TrisZ
-                theRay.FluxZ = br.ReadSingle
+                theRay.FluxZ = br.ReadSingle : theRay.FluxY = theRay.FluxZ
             Case RayEngine.RayColorTypeEnum.TrisColor
                 theRay.FluxX = br.ReadSingle
                 theRay.FluxY = br.ReadSingle
