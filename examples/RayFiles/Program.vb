@@ -16,6 +16,8 @@ Module Program
             Console.Error.WriteLine("usage: RayFiles.exe <file.rsm> <output base> <count>[,<count>...] <format>[,<format>...] [colour type]")
             Return 1
         End If
+        ' As in a Windows Forms caller: the library's background reads report back on this thread.
+        Threading.SynchronizationContext.SetSynchronizationContext(New Windows.Forms.WindowsFormsSynchronizationContext())
         Dim outputBase As String = IO.Path.GetFullPath(args(1))
         Dim counts As List(Of Integer) = args(2).Split(","c).Select(Function(s) Integer.Parse(s)).ToList()
         Dim formats As List(Of RayWriterBase.RayFormatEnum) = args(3).Split(","c).Select(Function(s) CType([Enum].Parse(GetType(RayWriterBase.RayFormatEnum), s, True), RayWriterBase.RayFormatEnum)).ToList()
