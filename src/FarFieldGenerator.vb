@@ -689,7 +689,7 @@ Public Class FarFieldGenerator
         Dim ms As New MeasurementDataSet.MeasurementDataTable
 
         Try
-            gSourceModel.gMeasurementTA.FillByMeasurementID(ms, measurementID)
+            If gSourceModel.gMeasurementTA.FillByMeasurementID(ms, measurementID) = 0 Then Return Nothing
         Catch ex As Exception
             Return Nothing
         End Try
@@ -719,7 +719,7 @@ Public Class FarFieldGenerator
         sifm.InclinationAngleDeg = CType(r("InclinationAngleDeg"), Single)
         sifm.AzimuthXAngleDeg = CType(r("AzimuthXAngleDeg"), Single)
         sifm.InclinationPhysicalAngleDeg = CType(r("InclinationPhysicalDeg"), Single)
-        sifm.InclinationPhysicalAngleDeg = CType(r("AzimuthXPhysicalDeg"), Single) 'this was misnamed AzumithYPhys when database designed
+        sifm.AzimuthXPhysicalAngleDeg = CType(r("AzimuthXPhysicalDeg"), Single) 'this was misnamed AzumithYPhys when database designed
         sifm.RotationFlag = CType(r("RotationFlag"), Boolean)
         sifm.SpectralResponse = CType(r("SpectralResponse"), SpectralResponseType)
         ' The stored scale is multiplied by the caller's global scaling, so every value read from

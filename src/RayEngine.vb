@@ -942,7 +942,7 @@ Partial Public Class RayEngine
         ' An ID no queued ray can have forces GetNextRay to load the first measurement.
         mCurrentDatabaseID = UInt32.MaxValue
 
-        mCameraDistance = gSourceModel.SourceInfo.CameraDistance * RadiantCommon.UOM.GetDistanceConversionFactor(mDistanceUnit) / RadiantCommon.UOM.GetDistanceConversionFactor(DistanceUnitType.Meters) ' convert to meters
+        mCameraDistance = gSourceModel.SourceInfo.CameraDistance / RadiantCommon.UOM.GetDistanceConversionFactor(mDistanceUnit) * RadiantCommon.UOM.GetDistanceConversionFactor(DistanceUnitType.Meters) ' convert to meters
         mCameraDistanceSquared = mCameraDistance ^ 2
         If mRayColorType = RayColorTypeEnum.Spectral And gSourceModel.SourceInfo.SpectralType = SpectralResponseType.SPD Then
             ' 401 bins cover 380–780 nm in 1 nm steps.
@@ -3147,7 +3147,7 @@ Partial Public Class RayEngine
             End If
         End If
 
-        lutmeas = RayTraceLUTList(0)(CInt(AzimuthDeg / AzimuthDegreeStep), Math.Min(RayTraceLUTList(0).GetUpperBound(1), CInt(InclinationDeg / InclinationDegreeStep)))
+        lutmeas = RayTraceLUTList(0)(CInt(AzimuthDeg / AzimuthDegreeStep) Mod RayTraceLUTList(0).GetLength(0), Math.Min(RayTraceLUTList(0).GetUpperBound(1), CInt(InclinationDeg / InclinationDegreeStep)))
 
         CurMeasurement = New RayTraceMeasurement
 
@@ -3528,7 +3528,7 @@ CreateRaytraceLUT:
                 End If
             End If
         End If
-        lutmeas = RayTraceLUTList(0)(CInt(AzimuthDeg / AzimuthDegreeStep), Math.Min(RayTraceLUTList(0).GetUpperBound(1), CInt(InclinationDeg / InclinationDegreeStep)))
+        lutmeas = RayTraceLUTList(0)(CInt(AzimuthDeg / AzimuthDegreeStep) Mod RayTraceLUTList(0).GetLength(0), Math.Min(RayTraceLUTList(0).GetUpperBound(1), CInt(InclinationDeg / InclinationDegreeStep)))
 
         If mMeasurementList Is Nothing OrElse mMeasurementList.Count = 0 Then
             BuildMeasurementList()
