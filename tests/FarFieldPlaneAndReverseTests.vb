@@ -20,7 +20,6 @@ Public Class FarFieldPlaneAndReverseTests
     ''' synchronization context, so the engine's background reads complete on this thread.
     ''' </summary>
     Private Shared Function OpenModel(ByVal file As String) As RayEngine
-        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Return SyntheticModel.Open(file)
     End Function
 
@@ -182,7 +181,7 @@ Public Class FarFieldPlaneAndReverseTests
         Dim generator As New IllumOnAPlaneGenerator(2.0F, 20, 20, 1.0F, 1.0F, If(viaProperty, PhotometricUnitType.IlluminanceLux, unit))
         If viaProperty Then generator.IlluminanceUnit = unit
         ' The generator traces with its own engine, which the caller opens on the model.
-        SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        SyntheticModel.UseFormsContext()
         generator.RayEngine.RSMOpenAndConnect(file, Nothing)
         generator.SourceFlux = generator.RayEngine.MeasuredFlux
         generator.RayEngine.NbrOfRaysToGenerate = 500000

@@ -31,7 +31,6 @@ Public Class RayGenerationTests
     ''' back through it (without one its completions race GetNextRay's own starts).
     ''' </summary>
     Private Shared Function OpenModel(ByVal rays As Integer, ByVal file As String) As RayEngine
-        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
         Dim engine As RayEngine = SyntheticModel.Open(file)
         engine.SeedRandom(1)
         engine.NbrOfRaysToGenerate = rays

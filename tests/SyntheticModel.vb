@@ -30,12 +30,45 @@ Friend Module SyntheticModel
     End Function
 
     ''' <summary>
-    ''' A new RayEngine with the model opened through RSMOpenAndConnect.
+    ''' A new RayEngine with the model opened through RSMOpenAndConnect, on a thread that has the
+    ''' caller's Windows Forms context (see UseFormsContext).
     ''' </summary>
     Friend Function Open(ByVal file As String) As RayEngine
+        UseFormsContext()
         Dim engine As New RayEngine()
         engine.RSMOpenAndConnect(file, Nothing)
         Return engine
     End Function
+
+    ''' <summary>
+    ''' Gives the test's thread what a Windows Forms caller's thread has: the library's background
+    ''' measurement reads report back on the thread that started them, when it pumps messages.
+    ''' Without it their completions race GetNextRay's own starts. Mono's
+    ''' WindowsFormsSynchronizationContext posts to the first thread that used it, and xunit runs
+    ''' tests on several threads, so each thread gets its own.
+    ''' </summary>
+    Friend Sub UseFormsContext()
+        Threading.SynchronizationContext.SetSynchronizationContext(New FormsThreadContext())
+    End Sub
+
+    Private Class FormsThreadContext
+        Inherits Threading.SynchronizationContext
+
+        Private ReadOnly mControl As New Control()
+
+        Friend Sub New()
+            ' The window handle, and so the message queue the posts go to, belongs to this thread.
+            mControl.CreateControl()
+            Dim handle As IntPtr = mControl.Handle
+        End Sub
+
+        Public Overrides Sub Post(ByVal d As Threading.SendOrPostCallback, ByVal state As Object)
+            mControl.BeginInvoke(d, state)
+        End Sub
+
+        Public Overrides Sub Send(ByVal d As Threading.SendOrPostCallback, ByVal state As Object)
+            mControl.Invoke(d, state)
+        End Sub
+    End Class
 
 End Module
