@@ -75,6 +75,7 @@ Public Class OpenModelTests
     Public Sub LookupTableIsWrittenOnFirstOpenAndReadBackOnTheNext()
         Dim file As String = SyntheticModel.Make()
         Dim built As Integer = 0
+        SyntheticModel.UseFormsContext()
         Dim first As New RayEngine()
         AddHandler first.UpdatingLUT, Sub(sender, e) built += 1
         first.RSMOpenAndConnect(file, Nothing)

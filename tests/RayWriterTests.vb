@@ -43,6 +43,7 @@ Public Class RayWriterTests
     Private Shared Function WriteRayFiles(ByVal counts As List(Of Integer), ByVal formats As List(Of F), ByVal colour As RayEngine.RayColorTypeEnum, ByVal unit As DistanceUnitType, ByRef outputBase As String) As Long
         Dim model As String = SyntheticModel.Make()
         outputBase = IO.Path.Combine(IO.Path.GetDirectoryName(model), "rays")
+        SyntheticModel.UseFormsContext()
         Dim writer As New RayWriterMultiple(outputBase, counts, formats)
         writer.RayEngine.RSMOpenAndConnect(model, Nothing)
         writer.RayEngine.NbrOfRaysToGenerate = counts.Max()
