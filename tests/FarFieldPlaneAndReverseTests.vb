@@ -15,28 +15,9 @@ Public Class FarFieldPlaneAndReverseTests
         SynchronizationContext.SetSynchronizationContext(mContext)
     End Sub
 
-    ''' <summary>
-    ''' Opens the model as the caller's Windows Forms program would: on a thread with a Windows Forms
-    ''' synchronization context, so the engine's background reads complete on this thread.
-    ''' </summary>
-    Private Shared Function OpenModel(ByVal file As String) As RayEngine
-        Return SyntheticModel.Open(file)
-    End Function
-
-    ''' <summary>One value read straight from the model file.</summary>
-    Private Shared Function Query(ByVal file As String, ByVal sql As String) As Object
-        Using connection As New SqlCeConnection("Data Source=" & file)
-            connection.Open()
-            Using command As SqlCeCommand = connection.CreateCommand()
-                command.CommandText = sql
-                Return command.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
     ''' <summary>The measured Y intensity (cd) stored for one direction of the grid.</summary>
     Private Shared Function StoredIntensityY(ByVal file As String, ByVal inclination As Integer, ByVal azimuth As Integer) As Single
-        Return CSng(Query(file, "SELECT IntensityY FROM Measurement WHERE Catagory = 0 AND InclinationAngleDeg = " & inclination & " AND AzimuthXAngleDeg = " & azimuth))
+        Return CSng(SyntheticModel.Scalar(file, "SELECT IntensityY FROM Measurement WHERE Catagory = 0 AND InclinationAngleDeg = " & inclination & " AND AzimuthXAngleDeg = " & azimuth))
     End Function
 
     ''' <summary>A ray (mm) arriving at the source centre from (inclination, azimuth).</summary>
@@ -53,13 +34,13 @@ Public Class FarFieldPlaneAndReverseTests
     <Fact>
     Public Sub FarFieldBothIsWrittenAndSampledHighestOnAxis()
         Dim file As String = SyntheticModel.Make()
-        Dim engine As RayEngine = OpenModel(file)
+        Dim engine As RayEngine = SyntheticModel.Open(file)
         Dim forward As SIGMeasurement = Nothing, rearward As SIGMeasurement = Nothing
         Assert.True(FarFieldGenerator.GenerateFarFieldMeasurements(file, Nothing, Nothing, Nothing, RadarPlotViewEnum.Both, engine.MeasuredFlux, 1000000, 3, 90, False, forward, rearward))
-        Assert.Equal(2L, CLng(Query(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 4")))
+        Assert.Equal(2L, CLng(SyntheticModel.Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 4")))
 
         Dim samples(,) As RayEngine.stTrisIntensity = Nothing
-        Assert.True(OpenModel(file).GetSampledFarFieldIntensity(samples, 1))
+        Assert.True(SyntheticModel.Open(file).GetSampledFarFieldIntensity(samples, 1))
         Assert.Equal(359, samples.GetUpperBound(0))
         Assert.Equal(180, samples.GetUpperBound(1))
         Dim onAxis As Single = StoredIntensityY(file, 0, 0)
@@ -81,13 +62,13 @@ Public Class FarFieldPlaneAndReverseTests
     <InlineData(RadarPlotViewEnum.Backward, 180)>
     Public Sub FarFieldOneHemisphereWritesItsPlot(ByVal direction As RadarPlotViewEnum, ByVal inclination As Integer)
         Dim file As String = SyntheticModel.Make()
-        Dim engine As RayEngine = OpenModel(file)
+        Dim engine As RayEngine = SyntheticModel.Open(file)
         Dim other As New SIGMeasurement()
         Dim forward As SIGMeasurement = If(direction = RadarPlotViewEnum.Forward, Nothing, other)
         Dim rearward As SIGMeasurement = If(direction = RadarPlotViewEnum.Backward, Nothing, other)
         Assert.True(FarFieldGenerator.GenerateFarFieldMeasurements(file, Nothing, Nothing, Nothing, direction, engine.MeasuredFlux, 300000, 3, 90, False, forward, rearward))
-        Assert.Equal(1L, CLng(Query(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 4")))
-        Assert.Equal(CSng(inclination), CSng(Query(file, "SELECT InclinationAngleDeg FROM Measurement WHERE Catagory = 4")))
+        Assert.Equal(1L, CLng(SyntheticModel.Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 4")))
+        Assert.Equal(CSng(inclination), CSng(SyntheticModel.Scalar(file, "SELECT InclinationAngleDeg FROM Measurement WHERE Catagory = 4")))
         ' The plot's centre is the pole it faces: the lobe forward, dark behind.
         Dim traced As SIGMeasurement = If(direction = RadarPlotViewEnum.Forward, forward, rearward)
         Dim centre As Single = traced.GetColor(traced.CenterCol, traced.CenterRow).Y
@@ -105,12 +86,12 @@ Public Class FarFieldPlaneAndReverseTests
     <Fact>
     Public Sub FarFieldSamplingWithoutRearwardPlotGivesDarkBack()
         Dim file As String = SyntheticModel.Make()
-        Dim engine As RayEngine = OpenModel(file)
+        Dim engine As RayEngine = SyntheticModel.Open(file)
         Dim forward As SIGMeasurement = Nothing, rearward As New SIGMeasurement()
         Assert.True(FarFieldGenerator.GenerateFarFieldMeasurements(file, Nothing, Nothing, Nothing, RadarPlotViewEnum.Forward, engine.MeasuredFlux, 300000, 3, 90, False, forward, rearward))
 
         Dim samples(,) As RayEngine.stTrisIntensity = Nothing
-        Assert.True(OpenModel(file).GetSampledFarFieldIntensity(samples, 1))
+        Assert.True(SyntheticModel.Open(file).GetSampledFarFieldIntensity(samples, 1))
         Assert.InRange(samples(0, 0).trisYIntensity, 0.8F * StoredIntensityY(file, 0, 0), 1.2F * StoredIntensityY(file, 0, 0))
         Assert.Equal(0.0F, samples(90, 135).trisYIntensity)
         Assert.Equal(0.0F, samples(0, 180).trisYIntensity)
@@ -123,7 +104,7 @@ Public Class FarFieldPlaneAndReverseTests
     <Fact>
     Public Sub FarFieldSamplingWithoutPlotsTracesBehindTheDialogUntilCancelled()
         Dim file As String = SyntheticModel.Make()
-        Dim engine As RayEngine = OpenModel(file)
+        Dim engine As RayEngine = SyntheticModel.Open(file)
         Dim dialogSeen As Boolean = False
         Using timer As New System.Windows.Forms.Timer()
             timer.Interval = 200
@@ -141,7 +122,7 @@ Public Class FarFieldPlaneAndReverseTests
             Assert.Null(samples)
         End Using
         Assert.True(dialogSeen)
-        Assert.Equal(0L, CLng(Query(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 4")))
+        Assert.Equal(0L, CLng(SyntheticModel.Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 4")))
     End Sub
 
     ''' <summary>
@@ -151,11 +132,11 @@ Public Class FarFieldPlaneAndReverseTests
     <Fact>
     Public Sub FarFieldPlotReadsBackBothPhysicalAngles()
         Dim file As String = SyntheticModel.Make()
-        Dim engine As RayEngine = OpenModel(file)
+        Dim engine As RayEngine = SyntheticModel.Open(file)
         Dim forward As SIGMeasurement = Nothing, rearward As New SIGMeasurement()
         Assert.True(FarFieldGenerator.GenerateFarFieldMeasurements(file, Nothing, Nothing, Nothing, RadarPlotViewEnum.Forward, engine.MeasuredFlux, 20000, 3, 90, False, forward, rearward))
-        Dim id As Integer = CInt(Query(file, "SELECT MeasurementID FROM Measurement WHERE Catagory = 4"))
-        Query(file, "UPDATE Measurement SET InclinationPhysicalDeg = 12, AzimuthXPhysicalDeg = 34 WHERE MeasurementID = " & id)
+        Dim id As Integer = CInt(SyntheticModel.Scalar(file, "SELECT MeasurementID FROM Measurement WHERE Catagory = 4"))
+        SyntheticModel.Scalar(file, "UPDATE Measurement SET InclinationPhysicalDeg = 12, AzimuthXPhysicalDeg = 34 WHERE MeasurementID = " & id)
 
         Dim reader As Reflection.MethodInfo = GetType(FarFieldGenerator).GetMethod("readMeasurementFromDatabase", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim stored As SIGMeasurement = CType(reader.Invoke(New FarFieldGenerator(engine), New Object() {id, 1.0F}), SIGMeasurement)
@@ -213,7 +194,7 @@ Public Class FarFieldPlaneAndReverseTests
     <InlineData(30.0, 90.0)>
     <InlineData(30.0, 359.7)>
     Public Sub ReverseRayTracingGivesStoredLuminance(ByVal inclination As Double, ByVal azimuth As Double)
-        Dim engine As RayEngine = OpenModel(SyntheticModel.Make())
+        Dim engine As RayEngine = SyntheticModel.Open(SyntheticModel.Make())
         Dim r As Ray = RayFrom(inclination, azimuth)
         engine.ReverseRayTracing(r, 0)
         Assert.InRange(r.FluxY, 0.98F * CentreLuminance(inclination), 1.02F * CentreLuminance(inclination))
@@ -225,7 +206,7 @@ Public Class FarFieldPlaneAndReverseTests
     <InlineData(0.0, 0.0, -100.0)>
     <InlineData(150.0, 0.0, 100.0)>
     Public Sub ReverseRayTracingMissesGiveZero(ByVal inclination As Double, ByVal offsetMM As Double, ByVal startMM As Double)
-        Dim engine As RayEngine = OpenModel(SyntheticModel.Make())
+        Dim engine As RayEngine = SyntheticModel.Open(SyntheticModel.Make())
         Dim r As Ray = RayFrom(inclination, 0)
         r.Coordinate = r.Direction * -startMM + New Vector(offsetMM, 0, 0)
         r.FluxY = 1
@@ -242,7 +223,7 @@ Public Class FarFieldPlaneAndReverseTests
     <InlineData(359.7)>
     Public Sub ReverseRayTracingIntensityGivesStoredIntensity(ByVal azimuth As Double)
         Dim file As String = SyntheticModel.Make()
-        Dim engine As RayEngine = OpenModel(file)
+        Dim engine As RayEngine = SyntheticModel.Open(file)
         Dim r As Ray = RayFrom(61, azimuth)
         engine.ReverseRayTracingIntensity(r)
         Dim stored As Single = StoredIntensityY(file, 60, CInt(Math.Round(azimuth / 30) * 30) Mod 360)
@@ -255,7 +236,7 @@ Public Class FarFieldPlaneAndReverseTests
     ''' </summary>
     <Fact>
     Public Sub PlaneRotationAndPointInPlane()
-        OpenModel(SyntheticModel.Make())
+        SyntheticModel.Open(SyntheticModel.Make())
         Dim inclination As Single = CSng(50 * Math.PI / 180), azimuth As Single = CSng(120 * Math.PI / 180)
         Dim matrix As RotationMatrix = RayEngine.getPlaneRotationMatrix(inclination, azimuth)
         Dim normal As New Vector(inclination, azimuth, GoniometerType.Spherical)

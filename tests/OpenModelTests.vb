@@ -10,18 +10,6 @@ Imports System.Resources
 Public Class OpenModelTests
 
     ''' <summary>
-    ''' Reads one value from the model file, as written by the maker or by the library.
-    ''' </summary>
-    Private Shared Function Scalar(ByVal file As String, ByVal sql As String) As Object
-        Using connection As New SqlCeConnection("Data Source=" & file)
-            connection.Open()
-            Dim command As SqlCeCommand = connection.CreateCommand()
-            command.CommandText = sql
-            Return command.ExecuteScalar()
-        End Using
-    End Function
-
-    ''' <summary>
     ''' The library's own text for a message (its resources).
     ''' </summary>
     Private Shared Function Message(ByVal name As String) As String
@@ -34,7 +22,7 @@ Public Class OpenModelTests
         Dim engine As RayEngine = SyntheticModel.Open(file)
 
         ' The maker sums its Y intensities over the 30° grid: near the 800 lm asked, stored as Model_Lumens
-        Dim stored As Double = Double.Parse(CStr(Scalar(file, "SELECT Value FROM Settings WHERE Setting = 'Model_Lumens'")), CultureInfo.InvariantCulture)
+        Dim stored As Double = Double.Parse(CStr(SyntheticModel.Scalar(file, "SELECT Value FROM Settings WHERE Setting = 'Model_Lumens'")), CultureInfo.InvariantCulture)
         Assert.Equal(stored, engine.MeasuredFlux, 2)
         Assert.InRange(engine.MeasuredFlux, 780.0F, 820.0F)
         Assert.Equal(800.0F, engine.RatedFlux)
@@ -53,22 +41,22 @@ Public Class OpenModelTests
     <Fact>
     Public Sub OlderModelIsUpdatedTo20121030()
         Dim file As String = SyntheticModel.Make("--version", "20110101", "--spectra")
-        Assert.Equal(62, CInt(Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 0 AND CRI = 0")))
+        Assert.Equal(62, CInt(SyntheticModel.Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 0 AND CRI = 0")))
         SyntheticModel.Open(file)
 
-        Dim version As String = CStr(Scalar(file, "SELECT column_default FROM information_schema.columns WHERE TABLE_NAME = 'Version' AND COLUMN_NAME = 'DatabaseVer'"))
+        Dim version As String = CStr(SyntheticModel.Scalar(file, "SELECT column_default FROM information_schema.columns WHERE TABLE_NAME = 'Version' AND COLUMN_NAME = 'DatabaseVer'"))
         Assert.Equal("20121030", version.Replace("(", "").Replace(")", ""))
         ' 20110831: angle columns renamed and the old mirrored inclination (stored 150) turned back
-        Assert.Equal(30.0, CDbl(Scalar(file, "SELECT InclinationAngleDeg FROM Measurement WHERE MeasurementDesc = 'Inclination 30 Azimuth 60'")))
-        Assert.Equal("30", CStr(Scalar(file, "SELECT Value FROM Settings WHERE Category = 'ScanRange' AND Setting = 'InclinationIncrement'")))
+        Assert.Equal(30.0, CDbl(SyntheticModel.Scalar(file, "SELECT InclinationAngleDeg FROM Measurement WHERE MeasurementDesc = 'Inclination 30 Azimuth 60'")))
+        Assert.Equal("30", CStr(SyntheticModel.Scalar(file, "SELECT Value FROM Settings WHERE Category = 'ScanRange' AND Setting = 'InclinationIncrement'")))
         ' 20110906: the range settings renamed
-        Assert.Equal("0 to 180, Step 30", CStr(Scalar(file, "SELECT Value FROM Settings WHERE Category = 'SourceInfo' AND Setting = 'Inclination_Range'")))
+        Assert.Equal("0 to 180, Step 30", CStr(SyntheticModel.Scalar(file, "SELECT Value FROM Settings WHERE Category = 'SourceInfo' AND Setting = 'Inclination_Range'")))
         ' 20111019: ByteArrayData table added
-        Assert.Equal(0, CInt(Scalar(file, "SELECT COUNT(*) FROM ByteArrayData")))
+        Assert.Equal(0, CInt(SyntheticModel.Scalar(file, "SELECT COUNT(*) FROM ByteArrayData")))
         ' 20120215: UGR column added and zeroed
-        Assert.Equal(62, CInt(Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 0 AND UGR = 0")))
+        Assert.Equal(62, CInt(SyntheticModel.Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 0 AND UGR = 0")))
         ' 20121030: CRI computed from the spectra of the 25 directions that see the disc lit
-        Assert.Equal(25, CInt(Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 0 AND CRI > 50")))
+        Assert.Equal(25, CInt(SyntheticModel.Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 0 AND CRI > 50")))
     End Sub
 
     <Fact>
@@ -81,15 +69,15 @@ Public Class OpenModelTests
         first.RSMOpenAndConnect(file, Nothing)
         Assert.Equal(1, built)
         ' Seven layers of 360 azimuths × 181 inclinations (1° steps for the 30° scan)
-        Assert.Equal(7, CInt(Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 10 AND NbrCols = 360 AND NbrRows = 181")))
-        Dim lastID As Integer = CInt(Scalar(file, "SELECT MAX(MeasurementID) FROM Measurement WHERE Catagory = 10"))
+        Assert.Equal(7, CInt(SyntheticModel.Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 10 AND NbrCols = 360 AND NbrRows = 181")))
+        Dim lastID As Integer = CInt(SyntheticModel.Scalar(file, "SELECT MAX(MeasurementID) FROM Measurement WHERE Catagory = 10"))
 
         Dim second As New RayEngine()
         AddHandler second.UpdatingLUT, Sub(sender, e) built += 1
         second.RSMOpenAndConnect(file, Nothing)
         Assert.Equal(1, built)
-        Assert.Equal(lastID, CInt(Scalar(file, "SELECT MAX(MeasurementID) FROM Measurement WHERE Catagory = 10")))
-        Assert.Equal(7, CInt(Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 10")))
+        Assert.Equal(lastID, CInt(SyntheticModel.Scalar(file, "SELECT MAX(MeasurementID) FROM Measurement WHERE Catagory = 10")))
+        Assert.Equal(7, CInt(SyntheticModel.Scalar(file, "SELECT COUNT(*) FROM Measurement WHERE Catagory = 10")))
         ' The table read back serves generation
         second.NbrOfRaysToGenerate = 1000
         Assert.InRange(second.InitializeRaySet(), 800L, 1200L)

@@ -41,6 +41,18 @@ Friend Module SyntheticModel
     End Function
 
     ''' <summary>
+    ''' Runs one statement straight on the model file and returns its first value.
+    ''' </summary>
+    Friend Function Scalar(ByVal file As String, ByVal sql As String) As Object
+        Using connection As New System.Data.SqlServerCe.SqlCeConnection("Data Source=" & file)
+            connection.Open()
+            Dim command As System.Data.SqlServerCe.SqlCeCommand = connection.CreateCommand()
+            command.CommandText = sql
+            Return command.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>
     ''' Gives the test's thread what a Windows Forms caller's thread has: the library's background
     ''' measurement reads report back on the thread that started them, when it pumps messages.
     ''' Without it their completions race GetNextRay's own starts. Mono's
