@@ -942,7 +942,7 @@ Partial Public Class RayEngine
         ' An ID no queued ray can have forces GetNextRay to load the first measurement.
         mCurrentDatabaseID = UInt32.MaxValue
 
-        mCameraDistance = gSourceModel.SourceInfo.CameraDistance / RadiantCommon.UOM.GetDistanceConversionFactor(mDistanceUnit) * RadiantCommon.UOM.GetDistanceConversionFactor(DistanceUnitType.Meters) ' convert to meters
+        mCameraDistance = gSourceModel.SourceInfo.CameraDistance / RadiantCommon.UOM.GetDistanceConversionFactor(mDistanceUnit) * RadiantCommon.UOM.GetDistanceConversionFactor(DistanceUnitType.Meters) ' convert from meters to the ray unit
         mCameraDistanceSquared = mCameraDistance ^ 2
         If mRayColorType = RayColorTypeEnum.Spectral And gSourceModel.SourceInfo.SpectralType = SpectralResponseType.SPD Then
             ' 401 bins cover 380–780 nm in 1 nm steps.
@@ -1850,10 +1850,12 @@ Partial Public Class RayEngine
                     If gSourceModel.SourceInfo.ColorScan Then
                         tristemp = MeasurementBase.TristimlusType.X
                         Do
-                            ' For type 55, Y is the product of channels 1 and 0, and channel 0 is
-                            ' summed on its own. CRIValue is the ratio of the two sums.
+                            ' For type 55, Y is the product of channels 1 and 0, and channel 1 (the
+                            ' intensity) is summed on its own in X. CRIValue is the ratio of the two sums.
                             If type = 55 AndAlso tristemp = MeasurementBase.TristimlusType.Y Then
                                 FluxValue = mMeasurementList(dbCurrentMeasurementID)(0) * mMeasurementList(dbCurrentMeasurementID)(tristemp)
+                            ElseIf type = 55 AndAlso tristemp = MeasurementBase.TristimlusType.X Then
+                                FluxValue = mMeasurementList(dbCurrentMeasurementID)(1)
                             Else
                                 FluxValue = mMeasurementList(dbCurrentMeasurementID)(tristemp)
                             End If
@@ -1863,7 +1865,7 @@ Partial Public Class RayEngine
                     Else
                         If type = 55 Then
                             FluxValue = (mMeasurementList(dbCurrentMeasurementID)(1) * mMeasurementList(dbCurrentMeasurementID)(0))
-                            TotalFluxBuf(0) += (mMeasurementList(dbCurrentMeasurementID)(0) * TAreaBuf)
+                            TotalFluxBuf(0) += (mMeasurementList(dbCurrentMeasurementID)(1) * TAreaBuf)
                         Else
                             FluxValue = mMeasurementList(dbCurrentMeasurementID)(1)
                         End If
@@ -1876,6 +1878,8 @@ Partial Public Class RayEngine
                         Do
                             If type = 55 AndAlso tristemp = MeasurementBase.TristimlusType.Y Then
                                 FluxValue = GetInterpolatedIntensity(Inclination, AzimuthX, tristemp) * GetInterpolatedIntensity(Inclination, AzimuthX, MeasurementBase.TristimlusType.X)
+                            ElseIf type = 55 AndAlso tristemp = MeasurementBase.TristimlusType.X Then
+                                FluxValue = GetInterpolatedIntensity(Inclination, AzimuthX, MeasurementBase.TristimlusType.Y)
                             Else
                                 FluxValue = GetInterpolatedIntensity(Inclination, AzimuthX, tristemp)
                             End If
@@ -1885,7 +1889,7 @@ Partial Public Class RayEngine
                     Else
                         If type = 55 Then
                             FluxValue = GetInterpolatedIntensity(Inclination, AzimuthX, MeasurementBase.TristimlusType.Y) * GetInterpolatedIntensity(Inclination, AzimuthX, MeasurementBase.TristimlusType.X)
-                            TotalFluxBuf(0) += GetInterpolatedIntensity(Inclination, AzimuthX, MeasurementBase.TristimlusType.X) * TAreaBuf
+                            TotalFluxBuf(0) += GetInterpolatedIntensity(Inclination, AzimuthX, MeasurementBase.TristimlusType.Y) * TAreaBuf
                         Else
                             FluxValue = GetInterpolatedIntensity(Inclination, AzimuthX, MeasurementBase.TristimlusType.Y)
                         End If

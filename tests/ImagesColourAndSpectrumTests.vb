@@ -286,21 +286,29 @@ Public Class ImagesColourAndSpectrumTests
     End Sub
 
     ''' <summary>
-    ''' Type 55 (CRI): X is the CRI summed over the sphere, Y the CRI times the Y intensity, and
-    ''' CRIValue their ratio, as the code defines it (Σ CRI·I dΩ / Σ CRI dΩ).
+    ''' Type 55 (CRI): X is the Y intensity summed over the sphere, Y the CRI times the Y intensity,
+    ''' and CRIValue their ratio, the CRI weighted by the light (Σ CRI·I dΩ / Σ I dΩ), with and
+    ''' without a colour scan.
     ''' </summary>
-    <Fact>
-    Public Sub CriTotalsOfTheModel()
-        Dim file As String = SyntheticModel.Make("--spectra", "--inclination-step", "15")
+    <Theory>
+    <InlineData(1)>
+    <InlineData(0)>
+    Public Sub CriTotalsOfTheModel(ByVal colorScan As Integer)
+        ' A fine grid: the engine interpolates CRI and intensity apart, and on a coarse one the
+        ' dark rows' CRI of 0 pulls down the band at the lit edge.
+        Dim file As String = SyntheticModel.Make("--spectra", "--inclination-step", "5")
+        Execute(file, "UPDATE Settings SET Value = '" & colorScan & "' WHERE Setting = 'ColorScan'")
         Dim engine As RayEngine = SyntheticModel.Open(file)
         Dim cri As Single = -1
         Dim total As CIEColor = engine.CalculateTotalFlux(PhotometricTermType.Color_Rendering_Index, cri)
-        Dim criSum As Double = StoredSum(file, 15, "CRI")
-        Dim weighted As Double = StoredSum(file, 15, "CRI * IntensityY")
-        Assert.Equal(criSum, total.X, criSum * 0.05)
+        Dim intensity As Double = StoredSum(file, 5, "IntensityY")
+        Dim weighted As Double = StoredSum(file, 5, "CRI * IntensityY")
+        Assert.Equal(intensity, total.X, intensity * 0.05)
         Assert.Equal(weighted, total.Y, weighted * 0.05)
         Assert.Equal(0.0F, total.Z)
-        Assert.Equal(total.Y / total.X, cri, cri * 0.0001)
+        Assert.Equal(weighted / intensity, cri, 0.5)
+        Dim lit As Object() = Rows(file, "SELECT MIN(CRI), MAX(CRI) FROM Measurement WHERE Catagory = 0 AND IntensityY > 0")(0)
+        Assert.InRange(cri, CSng(lit(0)), CSng(lit(1)))
     End Sub
 
     <Fact>
