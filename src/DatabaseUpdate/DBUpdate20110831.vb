@@ -14,9 +14,10 @@ Friend Class DBUpdate20110831 : Implements IDatabaseUpdate
         command = connection.CreateCommand()
         command.Transaction = transaction
 
+        Dim reader1 As System.Data.SqlServerCe.SqlCeDataReader = Nothing
+
         Try
             With command
-                Dim reader1 As System.Data.SqlServerCe.SqlCeDataReader
                 Dim reader2 As System.Data.SqlServerCe.SqlCeDataReader
 
                 ' COUNT always yields one row, so Read succeeds and NUMCOL decides.
@@ -142,15 +143,18 @@ Friend Class DBUpdate20110831 : Implements IDatabaseUpdate
 
             End With
 
+            command.Dispose()
             command = Nothing
 
             transaction.Commit()
 
         Catch ex As Exception
             ' Every change in this step is undone, and the rethrown message names the step.
+            If reader1 IsNot Nothing Then reader1.Close()
             transaction.Rollback()
             Throw New System.Exception("Convert Radiant Source Model database to 20110831: " & Chr(13) & Chr(10) & ex.Message)
         Finally
+            If command IsNot Nothing Then command.Dispose()
             transaction.Dispose()
         End Try
 
