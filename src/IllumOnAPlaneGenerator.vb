@@ -21,10 +21,13 @@ Public Class IllumOnAPlaneGenerator
     Private WithEvents Statusformobj As StatusForm
     Public Event StatusUpdate(ByVal StatusObj As RayStatusEventArg)
     ''' <summary>
-    ''' Created once per instance, so rotation, range and colour settings carry over between runs.
+    ''' Created once per instance, so range and colour settings carry over between runs. The source
+    ''' rotation is put back after each run.
     ''' </summary>
     Private WithEvents mRayEngine As New RayEngine(0)
     Private mCancelRequested As Boolean
+    Private mSavedSourceRotation As Vector
+    Private mSourceRotationSet As Boolean = False
     Private mShowStatusForm As Boolean
     Private mSourceOffsetZ As Single
     Private mNbrSmooths As Integer
@@ -280,6 +283,8 @@ Public Class IllumOnAPlaneGenerator
             And gSourceModel.SourceInfo.SourceOrientation = SourceOrientationEnum.Horizontal Then
             '
             '   set the source rotation
+            mSavedSourceRotation = mRayEngine.SourceRotation
+            mSourceRotationSet = True
             mRayEngine.SourceRotation = New Vector(0, CSng(Math.PI / 2), 0)
         End If
         ' A cancel clicked during the first status update is honoured here, before any ray work
@@ -530,6 +535,11 @@ Public Class IllumOnAPlaneGenerator
         '   Revision History
         '   Date        Reason
         '   08/28/09    Original Code
+        If mSourceRotationSet Then
+            ' The property gives the stored angles, which are negated, so they are negated back.
+            mRayEngine.SourceRotation = -1 * mSavedSourceRotation
+            mSourceRotationSet = False
+        End If
         If Not Statusformobj Is Nothing Then
             Statusformobj.Close()
             Statusformobj = Nothing
