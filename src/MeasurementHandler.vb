@@ -68,7 +68,9 @@ Friend Class MeasurementHandler
             End If
         Next
         mTotalToBeRead = mDBIDs.Count
-        ReadMeasBW.RunWorkerAsync(mDBIDs(mMeasListTotal))
+        If mTotalToBeRead > 0 Then
+            ReadMeasBW.RunWorkerAsync(mDBIDs(mMeasListTotal))
+        End If
     End Sub
     Friend Sub CancelReading()
         If ReadMeasBW.IsBusy Then
@@ -112,7 +114,7 @@ Friend Class MeasurementHandler
         ' After cancelling, results are discarded; a waiting ReadMeas sees mCancelled and returns
         ' Nothing.
         If mCancelled Then Return
-        RaiseEvent BackgroundWorkerFinished(sender, e.Result)
+        RaiseEvent BackgroundWorkerFinished(sender, If(e.Error Is Nothing, e.Result, Nothing))
     End Sub
     Private Delegate Sub BackgroundWorkerFinishedEventHandler(ByVal sender As Object, ByVal meas As SIGMeasurement)
     Private Event BackgroundWorkerFinished As BackgroundWorkerFinishedEventHandler
