@@ -13,6 +13,7 @@ Public Class RayWriterASAP
         Dim bw As New BinaryWriter(fs)
         Dim myRay As Ray
 
+        Try
         ' The header is written with the counts RaySetInfo holds now. After the rays it is written
         ' again over the same bytes, so it must take the same number of bytes both times.
         WriteHeaderASAPBinary(fs, raySetSource.RaySetInfo)
@@ -34,8 +35,10 @@ Public Class RayWriterASAP
             WriteHeaderASAPBinary(fs, raySetSource.RaySetInfo)
         End If
 
-        bw.Close()
-        fs.Close()
+        Finally
+            bw.Close()
+            fs.Close()
+        End Try
         ' This is set even after a cancel. RayGenSuccessful still reports False in that case
         ' because it checks mCancelRequested first.
         mRayGenSuccessful = True
