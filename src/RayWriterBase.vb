@@ -310,6 +310,7 @@ Public MustInherit Class RayWriterBase
 
         Dim fs As New FileStream(mOutputFileName, FileMode.Create)
         Dim bw As New BinaryWriter(fs)
+        Try
 
         Dim myRay As Ray
         Dim checkSum As Double
@@ -336,7 +337,9 @@ Public MustInherit Class RayWriterBase
             WriteHeaderGenericBinary(bw, code, raySetSource.RaySetInfo, specialRayType)
         End If
 
-        fs.Close()
+        Finally
+            fs.Close()
+        End Try
 
         mRayGenSuccessful = True
     End Sub
