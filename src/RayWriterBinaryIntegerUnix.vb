@@ -75,9 +75,13 @@ Friend Class RayWriterBinaryIntegerUnix
     ConvFactorInt = MaxFlux / (32757 * 1)
 
     ' On cancel the conversion is skipped and the run is reported as unsuccessful.
-    If mCancelRequested = False Then
-      CovertToIntegerFormat(TempFileName, raySetSource.RaySetInfo.rayColorType, raySetSource.RaySetInfo.sourceRSMFileName)
-    End If
+    Try
+      If mCancelRequested = False Then
+        CovertToIntegerFormat(TempFileName, raySetSource.RaySetInfo.rayColorType, raySetSource.RaySetInfo.sourceRSMFileName)
+      End If
+    Finally
+      File.Delete(TempFileName)
+    End Try
 
     mRayGenSuccessful = (Not mCancelRequested)
 
@@ -88,8 +92,12 @@ Friend Class RayWriterBinaryIntegerUnix
     Dim SourceFile As FileStream = New FileStream(TempFileName, FileMode.Open)
     Dim SourceReader As BinaryReader = New BinaryReader(SourceFile)
 
-    Dim TargetFile As FileStream = New FileStream(mOutputFileName, FileMode.Create)
-    Dim TargetWriter As BinaryWriter = New BinaryWriter(TargetFile)
+    Dim TargetFile As FileStream = Nothing
+    Dim TargetWriter As BinaryWriter = Nothing
+    Dim aStatusForm As StatusForm = Nothing
+    Try
+    TargetFile = New FileStream(mOutputFileName, FileMode.Create)
+    TargetWriter = New BinaryWriter(TargetFile)
 
     Dim SourceFileType As Integer = SourceReader.ReadInt32
 
@@ -142,7 +150,7 @@ Friend Class RayWriterBinaryIntegerUnix
       nDirBins2 = SourceReader.ReadInt32()
     Next
 
-    Dim aStatusForm As StatusForm = New StatusForm
+    aStatusForm = New StatusForm
     aStatusForm.UpdateStatusAll("Converting to integer format...", GetTrisString(rayColorType), 0, CInt(NTotal), 0)
 
     ' WriteCString writes one byte per ASCII char plus a zero byte, so this field is 10 bytes.
@@ -276,14 +284,16 @@ Friend Class RayWriterBinaryIntegerUnix
       End Select
     Next
 
-    aStatusForm.Close()
+    Finally
+    If aStatusForm IsNot Nothing Then aStatusForm.Close()
 
     ' Close the files
 
     SourceReader.Close()
     SourceFile.Close()
-    TargetWriter.Close()
-    TargetFile.Close()
+    If TargetWriter IsNot Nothing Then TargetWriter.Close()
+    If TargetFile IsNot Nothing Then TargetFile.Close()
+    End Try
 
   End Sub
 
