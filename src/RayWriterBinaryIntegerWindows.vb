@@ -81,9 +81,15 @@ Public Class RayWriterBinaryIntegerWindows
     ConvFactorPos = MaxCoord / (2147483637.0 * 1)
     ConvFactorInt = MaxFlux / (32757 * 1)
 
-    CovertToIntegerFormat(TempFileName, raySetSource.RaySetInfo.rayColorType, raySetSource.RaySetInfo.sourceRSMFileName)
+    Try
+      If mCancelRequested = False Then
+        CovertToIntegerFormat(TempFileName, raySetSource.RaySetInfo.rayColorType, raySetSource.RaySetInfo.sourceRSMFileName)
 
-    mRayGenSuccessful = True
+        mRayGenSuccessful = True
+      End If
+    Finally
+      File.Delete(TempFileName)
+    End Try
 
   End Sub
 
@@ -94,6 +100,9 @@ Public Class RayWriterBinaryIntegerWindows
 
     Dim TargetFile As FileStream = New FileStream(mOutputFileName, FileMode.Create)
     Dim TargetWriter As BinaryWriter = New BinaryWriter(TargetFile)
+
+    Dim aStatusForm As StatusForm = Nothing
+    Try
 
     Dim SourceFileType As Integer = SourceReader.ReadInt32
 
@@ -207,7 +216,7 @@ Public Class RayWriterBinaryIntegerWindows
     TargetWriter.Write(" ".PadRight(12))
     TargetWriter.Write(" ".PadRight(12))
 
-    Dim aStatusForm As StatusForm = New StatusForm
+    aStatusForm = New StatusForm
     aStatusForm.UpdateStatusAll("Converting to integer format...", GetTrisString(rayColorType), 0, CInt(NTotal), 0)
 
     ' File itself in integer format
@@ -277,7 +286,8 @@ Public Class RayWriterBinaryIntegerWindows
           TargetWriter.Write(CShort(dblXMin1))
       End Select
     Next k
-    aStatusForm.Close()
+    Finally
+    If aStatusForm IsNot Nothing Then aStatusForm.Close()
 
     ' Close the files
 
@@ -285,6 +295,7 @@ Public Class RayWriterBinaryIntegerWindows
     SourceFile.Close()
     TargetWriter.Close()
     TargetFile.Close()
+    End Try
 
   End Sub
 
