@@ -26,10 +26,13 @@ Public Class RayWriterIntegra
         scaleF = raySetSource.RaySetInfo.actualRayCount / raySetSource.RaySetInfo.raySetFlux
 
         sWriter = New System.IO.StreamWriter(mOutputFileName, False)
+        Try
 
         WriteHeader(sWriter, raySetSource.RaySetInfo)
 
-        writePercentComplete = CInt(Math.Log10(raySetSource.RaySetInfo.actualRayCount))
+        If raySetSource.RaySetInfo.actualRayCount > 0 Then
+            writePercentComplete = CInt(Math.Log10(raySetSource.RaySetInfo.actualRayCount))
+        End If
 
         ' GetNextRay returns Nothing once the set ends. A cancel stops after the current ray, but
         ' the file is still closed and flagged successful, and its RayNumber line keeps the full
@@ -44,7 +47,9 @@ Public Class RayWriterIntegra
 
         Loop While Not aRay Is Nothing And Not mCancelRequested
 
-        sWriter.Close()
+        Finally
+            sWriter.Close()
+        End Try
 
         mRayGenSuccessful = True
 
