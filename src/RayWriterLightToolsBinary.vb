@@ -21,6 +21,7 @@ Public Class RayWriterLightToolsBinary
 
 
         writeStream1 = New FileStream(mOutputFileName, FileMode.Create)
+        Try
         bWriter = New System.IO.BinaryWriter(writeStream1)
 
         WriteHeader(bWriter, raySetSource.RaySetInfo)
@@ -48,7 +49,9 @@ Public Class RayWriterLightToolsBinary
             WriteHeader(bWriter, raySetSource.RaySetInfo)
         End If
 
-        writeStream1.Close()
+        Finally
+            writeStream1.Close()
+        End Try
 
         mRayGenSuccessful = True
 
