@@ -19,6 +19,7 @@ Public Class RayWriterLucid
         writeStream1 = New FileStream(mOutputFileName, FileMode.Create)
         bWriter = New System.IO.BinaryWriter(writeStream1)
 
+        Try
         WriteHeaderLucidBinary(bWriter, raySetSource.RaySetInfo)
 
         Dim aRay As Ray
@@ -40,10 +41,12 @@ Public Class RayWriterLucid
             WriteHeaderLucidBinary(bWriter, raySetSource.RaySetInfo)
         End If
 
+        Finally
         ' Closing the BinaryWriter also closes writeStream1, so the next Close has nothing left to
         ' do.
         bWriter.Close()
         writeStream1.Close()
+        End Try
 
         mRayGenSuccessful = True
 
