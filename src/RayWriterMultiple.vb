@@ -112,6 +112,7 @@ Public Class RayWriterMultiple
     Public Function WriteRayFiles() As eReturnVals
         'dimension the getter arrays
         Dim rayCountInfo(mNumbersOfRays.Count - 1) As cRayCountInfo
+        Try
 
         'create the temp files and binary reader/writers
         'set up some stuff
@@ -208,6 +209,7 @@ Public Class RayWriterMultiple
 
         ' Nothing was generated, so there is no set to scale or export.
         If everyNthRay <= 1 Then
+            Statusformobj.Close()
             Return eReturnVals.RV_Failed
         End If
 
@@ -217,6 +219,9 @@ Public Class RayWriterMultiple
             rayCountInfo(i).mFluxScaleFactorX = rayCountInfo(maxRaysIndex).mTotalFluxX / rayCountInfo(i).mTotalFluxX
             rayCountInfo(i).mFluxScaleFactorY = rayCountInfo(maxRaysIndex).mTotalFluxY / rayCountInfo(i).mTotalFluxY
             rayCountInfo(i).mFluxScaleFactorZ = rayCountInfo(maxRaysIndex).mTotalFluxZ / rayCountInfo(i).mTotalFluxZ
+            rayCountInfo(i).mRaySetInfo.totalXFlux = rayCountInfo(i).mTotalFluxX
+            rayCountInfo(i).mRaySetInfo.totalYFlux = rayCountInfo(i).mTotalFluxY
+            rayCountInfo(i).mRaySetInfo.totalZFlux = rayCountInfo(i).mTotalFluxZ
         Next
         ' Only the smaller sets are rewritten, so only their rays count toward scaling progress.
         Dim rayCountToScale As Integer = 0
@@ -383,7 +388,20 @@ Public Class RayWriterMultiple
         End If
 
         Return eReturnVals.RV_Success
+        Finally
+            releaseTempFiles(rayCountInfo)
+        End Try
     End Function
+
+    Private Shared Sub releaseTempFiles(ByVal rayCountInfo() As cRayCountInfo)
+        For Each info As cRayCountInfo In rayCountInfo
+            If info IsNot Nothing AndAlso info.mFileStream IsNot Nothing Then
+                Dim tempFileName As String = info.mFileStream.Name
+                info.mFileStream.Close()
+                IO.File.Delete(tempFileName)
+            End If
+        Next
+    End Sub
 
     ''' <summary>
     ''' Reads one record back from a temp file. The layout is six Singles for position and
