@@ -151,6 +151,9 @@ Public Class RayWriterTraceProBinary
         bwOut.Close()
         fsOut.Close()
         mySW.Close()
+        For iTempFile = 0 To TotalTempFiles - 1
+            tempFileArray(iTempFile).CloseAndDelete()
+        Next
 
         'Show successful Ray Generation
         If mCancelRequested = False Then mRayGenSuccessful = True
@@ -176,6 +179,13 @@ Public Class RayWriterTraceProBinary
             mFS = New System.IO.FileStream(mFileName, IO.FileMode.Create)
             mBW = New System.IO.BinaryWriter(mFS)
             mBR = New System.IO.BinaryReader(mFS)
+        End Sub
+
+        Public Sub CloseAndDelete()
+            mBW.Close()
+            mBR.Close()
+            mFS.Close()
+            IO.File.Delete(mFileName)
         End Sub
 
         Public ReadOnly Property ShortestWavelength() As Single
