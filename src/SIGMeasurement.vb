@@ -399,8 +399,10 @@ Public Class SIGMeasurement : Inherits Measurement
         ' Measurements with the same size, centre and content are added pixel by pixel. Any
         ' mismatch goes through addAdvanced.
         If Measurement1.NbrCols = Measurement2.NbrCols AndAlso Measurement1.NbrRows = Measurement2.NbrRows AndAlso Measurement1.CenterCol = Measurement2.CenterCol AndAlso Measurement1.CenterRow = Measurement2.CenterRow AndAlso Measurement1.Content = Measurement2.Content Then
+            Dim OriginalContent As MeasurementBase.MeasurementContentType = Measurement1.Content
             Measurement1.Content = MeasurementBase.MeasurementContentType.mctRadiantIntensity
             Meas = CType(Measurement1, Measurement) + CType(Measurement2, Measurement)
+            Measurement1.Content = OriginalContent
         Else
             Meas = Measurement.addAdvanced(CType(Measurement1, Measurement), CType(Measurement2, Measurement))
         End If
@@ -538,6 +540,7 @@ Public Class SIGMeasurement : Inherits Measurement
                 ' If the conversion fails, the method returns without building the measurement
                 ' and without reading the basic information.
                 If (rtnCode <> 0) Or nImageHandle = Nothing Then
+                    rsSysInfoMeas.Close()
                     Exit Sub
                 End If
                 RadiantCommon.RiImage20NoLead.riGetImageInfo(riImageInfo, nImageHandle)
@@ -546,6 +549,7 @@ Public Class SIGMeasurement : Inherits Measurement
             Else
                 Dim rtnCode As Integer = RadiantCommon.RiImage20NoLead.riDecompressImage(ImageByteArray(0), ImageSize, riImageInfo, nImageHandle)
                 If (rtnCode <> 0) Or nImageHandle = Nothing Then
+                    rsSysInfoMeas.Close()
                     Exit Sub
                 End If
             End If
@@ -599,7 +603,7 @@ Public Class SIGMeasurement : Inherits Measurement
             Me.CenterRow = CInt(rsSysInfoMeas.Item("CenterRow"))
             Me.BinLevelCol = CShort(rsSysInfoMeas.Item("HorzBinLevel")) 'integ cam
             Me.PhotometricTerm = PhotometricTermType.ptSourceIntensity 'integ cam
-            Me.PhotometricUnit = Me.PhotometricUnit
+            Me.PhotometricUnit = gSourceModel.SourceInfo.RS6and7PhotometricUnit
 
 
             ' Pixels per metre become a size per pixel. For example, 2000 pels per metre gives
@@ -635,6 +639,7 @@ Public Class SIGMeasurement : Inherits Measurement
             Me.SpectralResponse = gSourceModel.SourceInfo.SpectralType 'Integ cam
 
         End If
+        rsSysInfoMeas.Close()
     End Sub
 
     Private Sub ReadRS7Meas(ByVal MeasurementID As Integer, ByVal TristimulusValue As MeasurementBase.TristimlusType)
@@ -676,6 +681,7 @@ Public Class SIGMeasurement : Inherits Measurement
             If ImageType = 2 Then
                 Dim rtnCode As Integer = RadiantCommon.RiImage20NoLead.riStringToHandle(ImageByteArray(0), ImageSize, nImageHandle, 1)
                 If (rtnCode <> 0) Or nImageHandle = Nothing Then
+                    rsSysInfoMeas.Close()
                     Exit Sub
                 End If
                 RadiantCommon.RiImage20NoLead.riGetImageInfo(riImageInfo, nImageHandle)
@@ -683,6 +689,7 @@ Public Class SIGMeasurement : Inherits Measurement
 
                 Dim rtnCode As Integer = RadiantCommon.RiImage20NoLead.riDecompressImage(ImageByteArray(0), ImageSize, riImageInfo, nImageHandle)
                 If (rtnCode <> 0) Or nImageHandle = Nothing Then
+                    rsSysInfoMeas.Close()
                     Exit Sub
                 End If
             End If
@@ -695,6 +702,7 @@ Public Class SIGMeasurement : Inherits Measurement
             RadiantCommon.RiImage20NoLead.riImageFree(nImageHandle)
             Me.CreateMeasurement(ImageArray, ColorTrans)
         End If
+        rsSysInfoMeas.Close()
         ' The basic information is read even when no image row matched, so the angles and
         ' scale still load.
         ReadRS7BasicInfo(MeasurementID)
@@ -730,12 +738,14 @@ Public Class SIGMeasurement : Inherits Measurement
             If ImageType = 2 Then
                 Dim rtnCode As Integer = RadiantCommon.RiImage20NoLead.riStringToHandle(ImageByteArray(0), ImageSize, nImageHandle, 1)
                 If (rtnCode <> 0) Or nImageHandle = Nothing Then
+                    rsSysInfoMeas.Close()
                     Exit Sub
                 End If
                 RadiantCommon.RiImage20NoLead.riGetImageInfo(riImageInfo, nImageHandle)
             Else
                 Dim rtnCode As Integer = RadiantCommon.RiImage20NoLead.riDecompressImage(ImageByteArray(0), ImageSize, riImageInfo, nImageHandle)
                 If (rtnCode <> 0) Or nImageHandle = Nothing Then
+                    rsSysInfoMeas.Close()
                     Exit Sub
                 End If
             End If
@@ -765,6 +775,8 @@ Public Class SIGMeasurement : Inherits Measurement
             Me.CameraDirection.C(2) = CDbl(rsSysInfoMeas.Item("VectorZ"))
             Me.BinLevelRow = 1
             Me.SpectralResponse = gSourceModel.SourceInfo.SpectralType
+            rsSysInfoMeas.Close()
+        Else
             rsSysInfoMeas.Close()
         End If
     End Sub
@@ -996,8 +1008,8 @@ Public Class SIGMeasurement : Inherits Measurement
             MeasurementRow.InclinationAngleDeg = Me.InclinationAngleDeg
             MeasurementRow.AzimuthXAngleDeg = Me.AzimuthXAngleDeg
 
-            MeasurementRow.InclinationPhysicalDeg = Me.DUTDistance
-            MeasurementRow.AzimuthXPhysicalDeg = Me.DUTPositionX
+            MeasurementRow.InclinationPhysicalDeg = Me.InclinationPhysicalAngleDeg
+            MeasurementRow.AzimuthXPhysicalDeg = Me.AzimuthXPhysicalAngleDeg
 
             MeasurementRow.LastChangedDate = Now
             MeasurementRow.MeasurementDateTime = Me.MeasurementDateTime
