@@ -283,11 +283,13 @@ Class SourceModelClass
         Dim Cmd As SqlCeCommand = RS7SystemTableObj.CreateCommand
         Cmd.CommandText = SQLCmd2
         Dim Rdr As SqlCeDataReader = Cmd.ExecuteReader()
+        Rdr.Read()
         ' The DatabaseType blob is read as one UTF-16 character and Val converts its digit.
         ' Example: bytes 0x32 0x00 give "2", which is Demo. A non-digit gives 0.
         Dim bytes As Byte() = Rdr("DatabaseType")
         Dim DatabaseType As Char = BitConverter.ToChar(bytes, 0)
         Rdr.Close()
+        connection2.Close()
         ' Unlike the RS6 reader, this value is stored without mapping, so a value outside 1 to 3
         ' is kept as is.
         SourceInfo.SourceModelType = Val(DatabaseType)
@@ -375,9 +377,11 @@ Class SourceModelClass
         Dim Cmd2 As SqlCeCommand = RS6SystemTableObj.CreateCommand
         Cmd2.CommandText = SQLCmd3
         Dim Rdr2 As SqlCeDataReader = Cmd2.ExecuteReader()
+        Rdr2.Read()
         Dim bytes2 As Byte() = Rdr2("DatabaseType")
         Dim DatabaseType2 As Char = BitConverter.ToChar(bytes2, 0)
         Rdr2.Close()
+        connection2.Close()
 
         ' Only 2 and 3 are recognised. Every other value, including a non-digit (Val gives 0),
         ' becomes Standard.
@@ -659,6 +663,7 @@ Class SourceModelClass
 
             output.Add(intensity.DatabaseID, intensity)
         End While
+        rdrMeasurement.Close()
 
         timespan.Stop()
         ' Elapsed read time in milliseconds, written to the console on every call.
