@@ -81,12 +81,12 @@ Public Class SpectralPowerDistribution
                 mTotalPowerAllSpectrum = mTotalPowerAllSpectrum + Intensity * sm.WavelengthStep
                 If nm >= WavelengthBeg And nm <= WavelengthEnd Then
                     TotalLumens = TotalLumens + Intensity * RadiantCommon.CIE1931.YBar(nm) * Y2Luminance
-                    ' Only positive in-band samples get an entry, but the running sum also counts
-                    ' out-of-band power.
-                    mWaveLengthSum(i).PowerSum = mTotalPowerAllSpectrum
+                    ' Only positive in-band samples get an entry, and the running sum counts
+                    ' only in-band power.
+                    mTotalPowerUsedSpectrum = mTotalPowerUsedSpectrum + Intensity * sm.WavelengthStep
+                    mWaveLengthSum(i).PowerSum = mTotalPowerUsedSpectrum
                     mWaveLengthSum(i).Wavelength = CSng(nm)
                     i = i + 1
-                    mTotalPowerUsedSpectrum = mTotalPowerUsedSpectrum + Intensity * sm.WavelengthStep
                 End If
             End If
         Next
