@@ -12,6 +12,8 @@ Public Class FarFieldGenerator
     Dim mShowStatusForm As Boolean
     WithEvents Statusformobj As StatusForm
     Dim mCancelRequested As Boolean
+    Dim mSavedSourceRotation As Vector
+    Dim mSourceRotationSet As Boolean = False
 
     Public Sub New(Optional rayEng As RayEngine = Nothing)
         If rayEng Is Nothing Then
@@ -80,6 +82,8 @@ Public Class FarFieldGenerator
         ' and to the left (180 degrees from its original orientation).  So we now need to rotate lamp 2 (the SIG310) 
         ' 90 degrees, so that inclination angles all work out correctly. 
         If (gSourceModel.SourceInfo.SIGModelNbr = SIGModelNbrEnum.SIG300 Or gSourceModel.SourceInfo.SIGModelNbr = SIGModelNbrEnum.SIG310) And gSourceModel.SourceInfo.SourceOrientation = RayGeneratorModule.SourceOrientationEnum.Horizontal Then
+            mSavedSourceRotation = mRayEngine.SourceRotation
+            mSourceRotationSet = True
             mRayEngine.SourceRotation = New Vector(0, CSng(Math.PI / 2), 0)
         End If
 
@@ -274,6 +278,11 @@ Public Class FarFieldGenerator
     End Sub
 
     Private Sub FinalizeFarField()
+        If mSourceRotationSet Then
+            ' The property gives the stored angles, which are negated, so they are negated back.
+            mRayEngine.SourceRotation = -1 * mSavedSourceRotation
+            mSourceRotationSet = False
+        End If
         If Statusformobj IsNot Nothing Then
             Statusformobj.Close()
             Statusformobj = Nothing
