@@ -15,6 +15,7 @@ Public Class RayWriterGenericASCII
        Dim newRay As Ray
 
        writer = New StreamWriter(mOutputFileName, False)
+       Try
 
        ' The RayType codes are not in enum order, and a color type not listed here writes no
        ' RayType line.
@@ -50,7 +51,9 @@ Public Class RayWriterGenericASCII
          End If
        Loop Until newRay IsNot Nothing = False Or mCancelRequested
 
-       writer.Close()
+       Finally
+         writer.Close()
+       End Try
 
        mRayGenSuccessful = True
 

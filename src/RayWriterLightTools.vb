@@ -14,6 +14,7 @@ Public Class RayWriterLightTools
         Dim sWriter As System.IO.StreamWriter = Nothing
 
         sWriter = New System.IO.StreamWriter(mOutputFileName, False)
+        Try
 
         WriteHeader(sWriter, raySetSource.RaySetInfo)
 
@@ -32,7 +33,9 @@ Public Class RayWriterLightTools
         ' partial file still ends with the marker.
         sWriter.WriteLine("LT_ENDOFDATA")
 
-        sWriter.Close()
+        Finally
+            sWriter.Close()
+        End Try
 
         mRayGenSuccessful = True
 

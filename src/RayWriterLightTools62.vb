@@ -22,6 +22,7 @@ Public Class RayWriterLightTools62
         Dim sWriter As System.IO.StreamWriter = Nothing
 
         sWriter = New System.IO.StreamWriter(mOutputFileName, False)
+        Try
 
         WriteHeader(sWriter, raySetSource.RaySetInfo)
 
@@ -40,7 +41,9 @@ Public Class RayWriterLightTools62
 
         sWriter.WriteLine("LT_ENDOFDATA")
 
-        sWriter.Close()
+        Finally
+            sWriter.Close()
+        End Try
 
         mRayGenSuccessful = True
 

@@ -17,6 +17,7 @@ Public Class RayWriterSimulux
         'Open binary output file
         fsOut = New System.IO.FileStream(mOutputFileName, IO.FileMode.Create)
         bwOut = New System.IO.BinaryWriter(fsOut)
+        Try
         'It seems that there is no header info required for Simulux file.
         WriteHeaderSimuluxBinary(bwOut)
 
@@ -28,9 +29,11 @@ Public Class RayWriterSimulux
             End If
         Loop While myRay IsNot Nothing And mCancelRequested = False
 
+        Finally
         'Close all files
         bwOut.Close()
         fsOut.Close()
+        End Try
 
         'Show successful Ray Generation
         mRayGenSuccessful = True

@@ -14,6 +14,7 @@ Public Class RayWriterTracePro
         Dim sw As System.IO.StreamWriter = Nothing
 
         sw = New System.IO.StreamWriter(mOutputFileName, False)
+        Try
         WriteHeader(sw, raySetSource.RaySetInfo)
 
         'Loop through each ray and get myRay parameters
@@ -24,8 +25,10 @@ Public Class RayWriterTracePro
             End If
         Loop While myRay IsNot Nothing And mCancelRequested = False
 
+        Finally
         'Close all files
         sw.Close()
+        End Try
 
         'Show successful Ray Generation
         mRayGenSuccessful = True
