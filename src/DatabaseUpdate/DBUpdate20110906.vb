@@ -14,9 +14,10 @@ Friend Class DBUpdate20110906 : Implements IDatabaseUpdate
         command = connection.CreateCommand()
         command.Transaction = transaction
 
+        Dim reader1 As System.Data.SqlServerCe.SqlCeDataReader = Nothing
+
         Try
             With command
-                Dim reader1 As System.Data.SqlServerCe.SqlCeDataReader
 
                 .CommandText = "SELECT Value FROM Settings " & "WHERE Category = 'SourceInfo' AND Setting = 'Azimuth_Range'"
                 reader1 = .ExecuteReader()
@@ -69,14 +70,17 @@ Friend Class DBUpdate20110906 : Implements IDatabaseUpdate
 
             End With
 
+            command.Dispose()
             command = Nothing
 
             transaction.Commit()
 
         Catch ex As Exception
+            If reader1 IsNot Nothing Then reader1.Close()
             transaction.Rollback()
             Throw New System.Exception("Convert Radiant Source Model database to 20110906: " & Chr(13) & Chr(10) & ex.Message)
         Finally
+            If command IsNot Nothing Then command.Dispose()
             transaction.Dispose()
         End Try
 

@@ -30,6 +30,7 @@ Friend Class DBUpdate20111019 : Implements IDatabaseUpdate
 
             End With
 
+            command.Dispose()
             command = Nothing
 
             transaction.Commit()
@@ -38,6 +39,7 @@ Friend Class DBUpdate20111019 : Implements IDatabaseUpdate
             transaction.Rollback()
             Throw New System.Exception("Convert Radiant Source Model database to 20111019: " & Chr(13) & Chr(10) & ex.Message)
         Finally
+            If command IsNot Nothing Then command.Dispose()
             transaction.Dispose()
         End Try
 

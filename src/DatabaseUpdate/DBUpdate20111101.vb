@@ -23,6 +23,7 @@ Friend Class DBUpdate20111101 : Implements IDatabaseUpdate
 
             End With
 
+            command.Dispose()
             command = Nothing
 
             transaction.Commit()
@@ -31,6 +32,7 @@ Friend Class DBUpdate20111101 : Implements IDatabaseUpdate
             transaction.Rollback()
             Throw New System.Exception("Convert Radiant Source Model database to 20111101: " & Chr(13) & Chr(10) & ex.Message)
         Finally
+            If command IsNot Nothing Then command.Dispose()
             transaction.Dispose()
         End Try
 

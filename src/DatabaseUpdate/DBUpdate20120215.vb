@@ -25,6 +25,7 @@ Friend Class DBUpdate20120215 : Implements IDatabaseUpdate
 
             End With
 
+            command.Dispose()
             command = Nothing
 
             transaction.Commit()
@@ -33,6 +34,7 @@ Friend Class DBUpdate20120215 : Implements IDatabaseUpdate
             transaction.Rollback()
             Throw New System.Exception("Convert Radiant Source Model database to 20120215: " & Chr(13) & Chr(10) & ex.Message)
         Finally
+            If command IsNot Nothing Then command.Dispose()
             transaction.Dispose()
         End Try
 

@@ -26,6 +26,7 @@ Friend Class DBUpdate20120327 : Implements IDatabaseUpdate
 
             End With
 
+            command.Dispose()
             command = Nothing
 
             transaction.Commit()
@@ -34,6 +35,7 @@ Friend Class DBUpdate20120327 : Implements IDatabaseUpdate
             transaction.Rollback()
             Throw New System.Exception("Convert Radiant Source Model database to 20120327: " & Chr(13) & Chr(10) & ex.Message)
         Finally
+            If command IsNot Nothing Then command.Dispose()
             transaction.Dispose()
         End Try
 

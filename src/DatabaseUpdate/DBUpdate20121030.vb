@@ -58,6 +58,7 @@ Friend Class DBUpdate20121030 : Implements IDatabaseUpdate
 
             End With
 
+            command.Dispose()
             command = Nothing
 
             transaction.Commit()
@@ -67,6 +68,7 @@ Friend Class DBUpdate20121030 : Implements IDatabaseUpdate
             transaction.Rollback()
             Throw New System.Exception("Convert Radiant Source Model database to 20121030: " & Chr(13) & Chr(10) & ex.Message)
         Finally
+            If command IsNot Nothing Then command.Dispose()
             transaction.Dispose()
         End Try
 
