@@ -125,8 +125,9 @@ Public Class FarFieldPlaneAndReverseTests
     End Sub
 
     ''' <summary>
-    ''' A stored plot reads back with both of its physical angles. No public call hands out the
-    ''' plot read back, so this reaches the generator's private reader.
+    ''' A stored plot reads back with both of its physical angles, and writes them back to their
+    ''' own columns. No public call hands out the plot read back, so this reaches the generator's
+    ''' private reader.
     ''' </summary>
     <Fact>
     Public Sub FarFieldPlotReadsBackBothPhysicalAngles()
@@ -141,6 +142,9 @@ Public Class FarFieldPlaneAndReverseTests
         Dim stored As SIGMeasurement = CType(reader.Invoke(New FarFieldGenerator(engine), New Object() {id, 1.0F}), SIGMeasurement)
         Assert.Equal(12.0F, stored.InclinationPhysicalAngleDeg)
         Assert.Equal(34.0F, stored.AzimuthXPhysicalAngleDeg)
+        stored.WriteToDatabase(CompressedFormat.SpecCompression, 0, 1)
+        Assert.Equal(12.0, CDbl(SyntheticModel.Scalar(file, "SELECT InclinationPhysicalDeg FROM Measurement WHERE MeasurementID = " & id)))
+        Assert.Equal(34.0, CDbl(SyntheticModel.Scalar(file, "SELECT AzimuthXPhysicalDeg FROM Measurement WHERE MeasurementID = " & id)))
     End Sub
 
 #End Region
@@ -150,22 +154,32 @@ Public Class FarFieldPlaneAndReverseTests
     ''' <summary>
     ''' The plane's centre gets the on-axis intensity over the distance squared, in the unit asked
     ''' for: lux, or W/m² through the luminous efficacy (683 lm/W). The property takes illuminance
-    ''' units only and falls back to lux.
+    ''' units only and falls back to lux. A run on a horizontal SIG300 source before, on the same
+    ''' generator, leaves the next source unturned.
     ''' </summary>
     <Theory>
-    <InlineData(PhotometricUnitType.IlluminanceLux, False, 1.0F)>
-    <InlineData(PhotometricUnitType.watt_m_2, False, 1.0F / 683.0F)>
-    <InlineData(PhotometricUnitType.watt_m_2, True, 1.0F)>
-    Public Sub IlluminanceOnAPlaneCentreIsIntensityOverDistanceSquared(ByVal unit As PhotometricUnitType, ByVal viaProperty As Boolean, ByVal factor As Single)
+    <InlineData(PhotometricUnitType.IlluminanceLux, False, 1.0F, False)>
+    <InlineData(PhotometricUnitType.watt_m_2, False, 1.0F / 683.0F, False)>
+    <InlineData(PhotometricUnitType.watt_m_2, True, 1.0F, False)>
+    <InlineData(PhotometricUnitType.IlluminanceLux, False, 1.0F, True)>
+    Public Sub IlluminanceOnAPlaneCentreIsIntensityOverDistanceSquared(ByVal unit As PhotometricUnitType, ByVal viaProperty As Boolean, ByVal factor As Single, ByVal afterHorizontalSource As Boolean)
         Dim file As String = SyntheticModel.Make()
         Dim generator As New IllumOnAPlaneGenerator(2.0F, 20, 20, 1.0F, 1.0F, If(viaProperty, PhotometricUnitType.IlluminanceLux, unit))
         If viaProperty Then generator.IlluminanceUnit = unit
         ' The generator traces with its own engine, which the caller opens on the model.
         SyntheticModel.UseFormsContext()
+        Dim plane As SIGMeasurement = Nothing
+        If afterHorizontalSource Then
+            ' The same generator first traces a horizontal SIG300 source, which it turns for that run.
+            Dim horizontal As String = SyntheticModel.Make()
+            SyntheticModel.Scalar(horizontal, "UPDATE Settings SET Value = 1 WHERE Category = 'SIGProperties' AND Setting IN ('SIGModelNbr', 'SourceOrientation')")
+            generator.RayEngine.RSMOpenAndConnect(horizontal, Nothing)
+            generator.RayEngine.NbrOfRaysToGenerate = 100000
+            generator.GenerateIllumOnAPlaneMeasurement(plane)
+        End If
         generator.RayEngine.RSMOpenAndConnect(file, Nothing)
         generator.SourceFlux = generator.RayEngine.MeasuredFlux
         generator.RayEngine.NbrOfRaysToGenerate = 500000
-        Dim plane As SIGMeasurement = Nothing
         generator.GenerateIllumOnAPlaneMeasurement(plane)
 
         Assert.False(generator.Cancelled)

@@ -276,4 +276,25 @@ Public Class RayGenerationTests
         Assert.Equal(1.0F, engine.GetIntegratedSPD().Intensity(555))
     End Sub
 
+    ''' <summary>
+    ''' Wavelengths are drawn from the power inside the band asked for alone: of three equal lines
+    ''' at 450, 550 and 650 nm, a band from 500 nm gives 550 and 650 nm in equal shares.
+    ''' </summary>
+    <Fact>
+    Public Sub UserSpectrumBandDrawsOnlyItsOwnPower()
+        Dim engine As RayEngine = OpenModel(3000, SyntheticModel.Make())
+        Dim lines(400) As Double
+        lines(450 - 380) = 1 : lines(550 - 380) = 1 : lines(650 - 380) = 1
+        engine.RayColorType = RayEngine.RayColorTypeEnum.Spectral
+        engine.SpectralGenerationMethod = RayEngine.SpectralGenerationMethodEnum.UserSupplied
+        engine.SpectralAdjustmentMethod = RayEngine.SpectralAdjustmentMethodEnum.GlobalSPD
+        engine.WavelengthMin = 500
+        engine.SPD_User = New SpectrometerMeasurement(lines, 380, 780)
+        Assert.True(engine.InitializeRaySet() > 0)
+        Dim rays As List(Of Double()) = DrawAll(engine)
+
+        Assert.All(rays, Sub(r) Assert.True(r(9) = 550 OrElse r(9) = 650))
+        Assert.InRange(rays.Where(Function(r) r(9) = 550).Count / rays.Count, 0.45, 0.55)
+    End Sub
+
 End Class

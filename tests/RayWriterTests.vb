@@ -124,7 +124,10 @@ Public Class RayWriterTests
         Dim formats As List(Of F) = [Enum].GetValues(GetType(F)).Cast(Of F)().ToList()
         Dim counts As New List(Of Integer) From {3000, 1000}
         Dim outputBase As String = Nothing
+        Dim tempFiles As String() = IO.Directory.GetFiles(IO.Path.GetTempPath())
         Dim expected As Long = WriteRayFiles(counts, formats, RayEngine.RayColorTypeEnum.TrisY, DistanceUnitType.Meters, outputBase)
+        ' The writers leave none of their temporary files behind.
+        Assert.Empty(IO.Directory.GetFiles(IO.Path.GetTempPath()).Except(tempFiles))
         ' The largest set holds every ray generated, the other every third (3000 / 1000).
         Dim sizes As Long() = {expected, expected \ 3}
         Dim problems As New List(Of String)
