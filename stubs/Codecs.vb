@@ -1,7 +1,7 @@
 ' Stand-in for the maker's RadiantCommon library: the image encodings behind CompressedFormat.
 ' Small working replacement written from the callers in src/. The maker's own encodings are not
 ' known and are not guessed: each format name gets one encoding of this stand-in's own, and the
-' same stand-in writes and reads it (PLAN.md decision 6). Pixels are Short(,) indexed (column,
+' same stand-in writes and reads it. Pixels are Short(,) indexed (column,
 ' row) and are laid out with the row index running fastest.
 
 Imports System.IO

@@ -62,8 +62,8 @@ Public Class RayGenerationTests
 
     ''' <summary>
     ''' The lobe is Z-rich and the disc X-rich, so within 30° of the axis the Z channel holds the
-    ''' largest share of its flux and X the smallest. A new engine weights by Y (GAPS I: the
-    ''' constructor must set the colour type through its property).
+    ''' largest share of its flux and X the smallest. A new engine weights by Y (the
+    ''' constructor sets the colour type through its property).
     ''' </summary>
     <Fact>
     Public Sub EachTristimulusSetIsWeightedByItsOwnChannel()

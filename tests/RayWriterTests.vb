@@ -145,7 +145,7 @@ Public Class RayWriterTests
 
     ''' <summary>
     ''' ASAP, SIMULUX, Integra and OPTIS write FluxY whatever the colour type, so a TrisX or TrisZ
-    ''' set read back from the writers' temp file must carry its flux there too (GAPS I: it came
+    ''' set read back from the writers' temp file must carry its flux there too (else it comes
     ''' out 0, and Inf in OPTIS, which divides by the largest FluxY).
     ''' </summary>
     <Theory>
