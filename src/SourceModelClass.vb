@@ -8,9 +8,9 @@ Imports RadiantCommon.SpectrometerMeasurement
 
 Class SourceModelClass
 
-    Friend DBSettingsSec As New SybeRio.DBSettings
-    Private SettingsMeasurement As New SybeRio.DBSettings
-    Friend Shared encryptor As New SybeRioCS.Utility.Encrypt("PASSPHRASE_PLACEHOLDER", "SALT_PLACEHOLDER", "IV_16_CHARACTERS")
+    Friend DBSettingsSec As New RadiantCommon.DBSettings
+    Private SettingsMeasurement As New RadiantCommon.DBSettings
+    Friend Shared encryptor As New RadiantCommonCS.Utility.Encrypt("PASSPHRASE_PLACEHOLDER", "SALT_PLACEHOLDER", "IV_16_CHARACTERS")
 
     ''' <summary>
     ''' Shared backing field: every SourceModelClass instance reads and writes the same connection
@@ -42,21 +42,21 @@ Class SourceModelClass
         Dim SIG300HorizontalBaseAngle As Single
         Dim SIGModelNbr As SIGModelNbrEnum
         Dim MachineType As RayEngine.MachineTypes
-        Dim GoniType As SybeRio.GoniometerType
+        Dim GoniType As RadiantCommon.GoniometerType
         Dim SourceOrientation As SourceOrientationEnum
         Dim ColorScan As Boolean
         Dim ModelLumens As Single '              The Lumens calculated by source model
         Dim RatedLumens As Single '              The Lumens reported by the source manufacturer 
         Dim PhotometerDistance As Single '         mm
         Dim SourceModelType As SourceModelTypeEnum
-        Dim RS6and7PhotometricUnit As SybeRio.PhotometricUnitType '     Relevant to RS6 and 7
-        Dim SpectralType As SybeRio.SpectralResponseType '     Relevant to RS6 and 7
+        Dim RS6and7PhotometricUnit As RadiantCommon.PhotometricUnitType '     Relevant to RS6 and 7
+        Dim SpectralType As RadiantCommon.SpectralResponseType '     Relevant to RS6 and 7
         Dim RS6ScaleFactorCol As Single '                Relevant to RS6
         Dim RS6ScaleFactorRow As Single '                Relevant to RS6
-        Dim RS6DistanceUnit As SybeRio.DistanceUnitType '                 Relevant to RS6
+        Dim RS6DistanceUnit As RadiantCommon.DistanceUnitType '                 Relevant to RS6
         Dim RS6IsAlignmentImageRecorded As Boolean
         Dim SpectralMeasurementIncluded As Boolean
-        Dim SourceType As SybeRio.SpectrometerMeasurement.SourceTypeEnum
+        Dim SourceType As RadiantCommon.SpectrometerMeasurement.SourceTypeEnum
         Dim DateScanned As String
         Dim NumMeasurement As Integer
         Dim Watermark As Integer
@@ -167,7 +167,7 @@ Class SourceModelClass
         SourceInfo.AzimuthXBegDeg = SettingsMeasurement.GetSingleSetting("ScanRange", "AzimuthBegin", 0)
         SourceInfo.AzimuthXEndDeg = SettingsMeasurement.GetSingleSetting("ScanRange", "AzimuthEnd", 360)
         SourceInfo.AzimuthXIncDeg = SettingsMeasurement.GetSingleSetting("ScanRange", "AzimuthIncrement", 20)
-        SourceInfo.GoniType = SettingsMeasurement.GetSetting("ScanRange", "GoniType", SybeRio.GoniometerType.TypeRing)
+        SourceInfo.GoniType = SettingsMeasurement.GetSetting("ScanRange", "GoniType", RadiantCommon.GoniometerType.TypeRing)
         SourceInfo.ReverseZAxis = False
         SourceInfo.IsSymmetrical = False
         SourceInfo.Dimensions = 3
@@ -184,10 +184,10 @@ Class SourceModelClass
         ' photometric.
         If ScanType = "Radiometric" Then
             SourceInfo.ColorIntensityData = False
-            SourceInfo.SpectralType = SybeRio.SpectralResponseType.Radiometric
+            SourceInfo.SpectralType = RadiantCommon.SpectralResponseType.Radiometric
         Else
             SourceInfo.ColorIntensityData = isColorIntensityDataPresent()
-            SourceInfo.SpectralType = SybeRio.SpectralResponseType.Photometric
+            SourceInfo.SpectralType = RadiantCommon.SpectralResponseType.Photometric
         End If
         SourceInfo.DateScanned = SettingsMeasurement.GetSetting("ScanEnvironment", "DateScanned", "")
         If String.IsNullOrWhiteSpace(SourceInfo.DateScanned) Then
@@ -241,7 +241,7 @@ Class SourceModelClass
         SourceInfo.AzimuthXBegDeg = SourceRow.PolarMinDeg
         SourceInfo.AzimuthXEndDeg = SourceRow.PolarMaxDeg
         SourceInfo.AzimuthXIncDeg = SourceRow.PolarIncrementDeg
-        SourceInfo.GoniType = SybeRio.GoniometerType.TypeC
+        SourceInfo.GoniType = RadiantCommon.GoniometerType.TypeC
         SourceInfo.ReverseZAxis = False
         SourceInfo.IsSymmetrical = False
         SourceInfo.Dimensions = 3
@@ -296,29 +296,29 @@ Class SourceModelClass
 
         Select Case SourceRow.LightContentUnit
             Case 0
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.erg_cm_2_sec
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.erg_cm_2_sec
             Case 1
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.erg_cm_2_sec_nm
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.erg_cm_2_sec_nm
             Case 2
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.erg_sec_m_2
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.erg_sec_m_2
             Case 3
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.erg_sec_m_2_nm
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.erg_sec_m_2_nm
             Case 4
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.microwatt_cm_2
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.microwatt_cm_2
             Case 5
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.microwatt_cm_2_nm
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.microwatt_cm_2_nm
             Case 6
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.watt_m_2
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.watt_m_2
             ' Unknown unit codes fall back to the same unit as code 5.
             Case Else
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.microwatt_cm_2_nm
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.microwatt_cm_2_nm
 
         End Select
 
         If SourceRow.LightType = 0 Then
-            SourceInfo.SpectralType = SybeRio.SpectralResponseType.Radiometric
+            SourceInfo.SpectralType = RadiantCommon.SpectralResponseType.Radiometric
         Else
-            SourceInfo.SpectralType = SybeRio.SpectralResponseType.Photometric
+            SourceInfo.SpectralType = RadiantCommon.SpectralResponseType.Photometric
         End If
     End Sub
 
@@ -335,7 +335,7 @@ Class SourceModelClass
         SourceInfo.AzimuthXBegDeg = SourceRow.PolarMinDeg
         SourceInfo.AzimuthXEndDeg = SourceRow.PolarMaxDeg
         SourceInfo.AzimuthXIncDeg = SourceRow.PolarIncrementDeg
-        SourceInfo.GoniType = SybeRio.GoniometerType.TypeC
+        SourceInfo.GoniType = RadiantCommon.GoniometerType.TypeC
         SourceInfo.ReverseZAxis = False
         SourceInfo.IsSymmetrical = False
         SourceInfo.Dimensions = 3
@@ -396,28 +396,28 @@ Class SourceModelClass
 
         Select Case SourceRow.LightContentUnit
             Case 0
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.erg_cm_2_sec
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.erg_cm_2_sec
             Case 1
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.erg_cm_2_sec_nm
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.erg_cm_2_sec_nm
             Case 2
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.erg_sec_m_2
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.erg_sec_m_2
             Case 3
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.erg_sec_m_2_nm
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.erg_sec_m_2_nm
             Case 4
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.microwatt_cm_2
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.microwatt_cm_2
             Case 5
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.microwatt_cm_2_nm
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.microwatt_cm_2_nm
             Case 6
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.watt_m_2
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.watt_m_2
             Case Else
-                SourceInfo.RS6and7PhotometricUnit = SybeRio.PhotometricUnitType.microwatt_cm_2_nm
+                SourceInfo.RS6and7PhotometricUnit = RadiantCommon.PhotometricUnitType.microwatt_cm_2_nm
 
         End Select
 
         If SourceRow.LightType = 0 Then
-            SourceInfo.SpectralType = SybeRio.SpectralResponseType.Radiometric
+            SourceInfo.SpectralType = RadiantCommon.SpectralResponseType.Radiometric
         Else
-            SourceInfo.SpectralType = SybeRio.SpectralResponseType.Photometric
+            SourceInfo.SpectralType = RadiantCommon.SpectralResponseType.Photometric
         End If
 
         ' Metres per pixel, e.g. 2000 pixels per metre gives 0.0005. A zero PixelsPerMeter gives
@@ -426,23 +426,23 @@ Class SourceModelClass
         SourceInfo.RS6ScaleFactorRow = 1 / SourceRow.PixelsPerMeterY
         Select Case SourceRow.Units
             Case 0
-                SourceInfo.RS6DistanceUnit = SybeRio.DistanceUnitType.mm
+                SourceInfo.RS6DistanceUnit = RadiantCommon.DistanceUnitType.mm
             Case 1
-                SourceInfo.RS6DistanceUnit = SybeRio.DistanceUnitType.cm
+                SourceInfo.RS6DistanceUnit = RadiantCommon.DistanceUnitType.cm
             Case 2
-                SourceInfo.RS6DistanceUnit = SybeRio.DistanceUnitType.dm
+                SourceInfo.RS6DistanceUnit = RadiantCommon.DistanceUnitType.dm
             Case 3
-                SourceInfo.RS6DistanceUnit = SybeRio.DistanceUnitType.meter
+                SourceInfo.RS6DistanceUnit = RadiantCommon.DistanceUnitType.meter
             Case 4
-                SourceInfo.RS6DistanceUnit = SybeRio.DistanceUnitType.inch
+                SourceInfo.RS6DistanceUnit = RadiantCommon.DistanceUnitType.inch
             ' Unknown unit codes are treated as inches, the same as code 4.
             Case Else
-                SourceInfo.RS6DistanceUnit = SybeRio.DistanceUnitType.inch
+                SourceInfo.RS6DistanceUnit = RadiantCommon.DistanceUnitType.inch
         End Select
     End Sub
 
     Friend Function UserDataDirectory() As String
-        Return SybeRio.CommonFunctions.AppDataFolder(SybeRio.CommonFunctions.CurrentApplicationName.ToString())
+        Return RadiantCommon.CommonFunctions.AppDataFolder(RadiantCommon.CommonFunctions.CurrentApplicationName.ToString())
     End Function
 
     Friend Sub SetDBSettings()
@@ -496,16 +496,16 @@ Class SourceModelClass
     ''' <summary>
     ''' Dispatches by format. Only RS8 honours the type argument.
     ''' </summary>
-    Friend Function GetMeasurementList(Optional ByVal type As SybeRio.PhotometricTermType = SybeRio.PhotometricTermType.Intensity) As List(Of MeasurementDirection)
+    Friend Function GetMeasurementList(Optional ByVal type As RadiantCommon.PhotometricTermType = RadiantCommon.PhotometricTermType.Intensity) As List(Of MeasurementDirection)
         If gRSMModelType = RayGeneratorModule.RSMType.RS8 Then
             Return GetRS8MeasurementList(type)
         ElseIf gRSMModelType = RayGeneratorModule.RSMType.RS7 Then
             ' CRI data exists only in RS8, so RS7 and RS6 return Nothing. Callers must handle
             ' Nothing for unsupported types as well.
-            If type = SybeRio.PhotometricTermType.CRI Then Return Nothing
+            If type = RadiantCommon.PhotometricTermType.CRI Then Return Nothing
             Return GetRS7MeasurementList()
         ElseIf gRSMModelType = RayGeneratorModule.RSMType.RS6 Then
-            If type = SybeRio.PhotometricTermType.CRI Then Return Nothing
+            If type = RadiantCommon.PhotometricTermType.CRI Then Return Nothing
             Return GetRS6MeasurementList()
         Else
             Return Nothing
@@ -516,7 +516,7 @@ Class SourceModelClass
     ''' The dictionary and wavelength variants exist only for RS8. Every other format returns
     ''' Nothing.
     ''' </summary>
-    Friend Function GetMeasurementDictionary(Optional ByVal type As SybeRio.PhotometricTermType = SybeRio.PhotometricTermType.Intensity) As Dictionary(Of UInt16, MeasurementDirection)
+    Friend Function GetMeasurementDictionary(Optional ByVal type As RadiantCommon.PhotometricTermType = RadiantCommon.PhotometricTermType.Intensity) As Dictionary(Of UInt16, MeasurementDirection)
         If gRSMModelType = RayGeneratorModule.RSMType.RS8 Then
             Return GetRS8MeasurementDictionary(type)
         Else
@@ -548,7 +548,7 @@ Class SourceModelClass
     ''' <param name="type">The type of photometric success the requested data. If the type is set to CRI Then the Y value will contain the luminous intensity and the X value will be the CRI and Z value is zero.</param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function GetRS8MeasurementList(Optional ByVal type As SybeRio.PhotometricTermType = SybeRio.PhotometricTermType.Intensity) As List(Of MeasurementDirection)
+    Private Function GetRS8MeasurementList(Optional ByVal type As RadiantCommon.PhotometricTermType = RadiantCommon.PhotometricTermType.Intensity) As List(Of MeasurementDirection)
         Dim dataset As MeasurementDataSet = New MeasurementDataSet()
 
 
@@ -566,7 +566,7 @@ Class SourceModelClass
                     Dim gp As GoniPosition = New GoniPosition(New PointTypeC(measurementRow.InclinationAngleDeg, measurementRow.AzimuthXAngleDeg))
                     intensity.InclinationAngleDeg = gp.TypeC.InclinationAngleDeg
                     intensity.AzimuthXAngleDeg = gp.TypeC.AzimuthAngleDeg
-                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, SybeRio.GoniometerType.TypeC)
+                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, RadiantCommon.GoniometerType.TypeC)
 
                 Case MachineTypes.NFMS
                     Dim gp As GoniPosition = New GoniPosition(New PointTypeC(measurementRow.InclinationAngleDeg, measurementRow.AzimuthXAngleDeg))
@@ -578,7 +578,7 @@ Class SourceModelClass
                     Dim gp2 As GoniPosition = New GoniPosition(New PointTypeB(-horizotalDeg, VerticalDeg))
                     intensity.InclinationAngleDeg = gp2.TypeC.InclinationAngleDeg
                     intensity.AzimuthXAngleDeg = gp2.TypeC.AzimuthAngleDeg
-                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, SybeRio.GoniometerType.TypeC)
+                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, RadiantCommon.GoniometerType.TypeC)
                 ' Other machine types keep the stored angles and the stored direction vector.
                 Case Else
                     intensity.AzimuthXAngleDeg = measurementRow.AzimuthXAngleDeg
@@ -588,7 +588,7 @@ Class SourceModelClass
 
             intensity.DatabaseID = measurementRow.MeasurementID
             ' For CRI the Y slot holds luminous intensity, the X slot holds CRI and Z is 0.
-            If type = SybeRio.PhotometricTermType.CRI Then
+            If type = RadiantCommon.PhotometricTermType.CRI Then
                 intensity(TristimlusType.TristimulusY) = measurementRow.IntensityY
                 intensity(TristimlusType.TristimulusX) = measurementRow.CRI
                 intensity(TristimlusType.TristimulusZ) = 0.0
@@ -604,7 +604,7 @@ Class SourceModelClass
 
     End Function
 
-    Private Function GetRS8MeasurementDictionary(Optional ByVal type As SybeRio.PhotometricTermType = SybeRio.PhotometricTermType.Intensity) As Dictionary(Of UInt16, MeasurementDirection)
+    Private Function GetRS8MeasurementDictionary(Optional ByVal type As RadiantCommon.PhotometricTermType = RadiantCommon.PhotometricTermType.Intensity) As Dictionary(Of UInt16, MeasurementDirection)
         Dim timespan As Stopwatch = New Stopwatch()
         timespan.Start()
 
@@ -624,7 +624,7 @@ Class SourceModelClass
                     Dim gp As GoniPosition = New GoniPosition(New PointTypeC(rdrMeasurement.Item("InclinationAngleDeg"), rdrMeasurement.Item("AzimuthXAngleDeg")))
                     intensity.InclinationAngleDeg = gp.TypeC.InclinationAngleDeg
                     intensity.AzimuthXAngleDeg = gp.TypeC.AzimuthAngleDeg
-                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, SybeRio.GoniometerType.TypeC)
+                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, RadiantCommon.GoniometerType.TypeC)
 
                 Case MachineTypes.NFMS
                     Dim gp As GoniPosition = New GoniPosition(New PointTypeC(rdrMeasurement.Item("InclinationAngleDeg"), rdrMeasurement.Item("AzimuthXAngleDeg")))
@@ -633,7 +633,7 @@ Class SourceModelClass
                     Dim gp2 As GoniPosition = New GoniPosition(New PointTypeB(-horizotalDeg, VerticalDeg))
                     intensity.InclinationAngleDeg = gp2.TypeC.InclinationAngleDeg
                     intensity.AzimuthXAngleDeg = gp2.TypeC.AzimuthAngleDeg
-                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, SybeRio.GoniometerType.TypeC)
+                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, RadiantCommon.GoniometerType.TypeC)
                 Case Else
                     intensity.AzimuthXAngleDeg = rdrMeasurement.Item("AzimuthXAngleDeg")
                     intensity.InclinationAngleDeg = rdrMeasurement.Item("InclinationAngleDeg") 'Vector Azimuth to Horizontal Angle
@@ -647,15 +647,15 @@ Class SourceModelClass
             ' UGR goes in the Y slot with X and Z at 0. Any type other than CRI, UGR or Intensity
             ' leaves all three slots at their defaults.
             Select Case type
-                Case SybeRio.PhotometricTermType.CRI
+                Case RadiantCommon.PhotometricTermType.CRI
                     intensity(TristimlusType.TristimulusY) = rdrMeasurement.Item("IntensityY")
                     intensity(TristimlusType.TristimulusX) = rdrMeasurement.Item("CRI")
                     intensity(TristimlusType.TristimulusZ) = 0.0
-                Case SybeRio.PhotometricTermType.UGR
+                Case RadiantCommon.PhotometricTermType.UGR
                     intensity(TristimlusType.TristimulusX) = 0.0
                     intensity(TristimlusType.TristimulusY) = rdrMeasurement.Item("UGR")
                     intensity(TristimlusType.TristimulusZ) = 0.0
-                Case SybeRio.PhotometricTermType.Intensity
+                Case RadiantCommon.PhotometricTermType.Intensity
                     intensity(TristimlusType.TristimulusX) = rdrMeasurement.Item("IntensityX")
                     intensity(TristimlusType.TristimulusY) = rdrMeasurement.Item("IntensityY")
                     intensity(TristimlusType.TristimulusZ) = rdrMeasurement.Item("IntensityZ")
@@ -690,7 +690,7 @@ Class SourceModelClass
                     ' AzimuthXAngleDeg.
                     intensity.InclinationAngleDeg = gp2.TypeSIG.AzimuthAngleDeg
                     intensity.AzimuthXAngleDeg = gp2.TypeSIG.PolarAngleDeg
-                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, SybeRio.GoniometerType.TypeSIG)
+                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, RadiantCommon.GoniometerType.TypeSIG)
 
                 Case MachineTypes.NFMS
                     Dim gp As GoniPosition = New GoniPosition(New PointTypeC(measurementRow.InclinationAngleDeg, measurementRow.AzimuthXAngleDeg))
@@ -699,7 +699,7 @@ Class SourceModelClass
                     Dim gp2 As GoniPosition = New GoniPosition(New PointTypeB(-horizotalDeg, VerticalDeg))
                     intensity.InclinationAngleDeg = gp2.TypeSIG.AzimuthAngleDeg
                     intensity.AzimuthXAngleDeg = gp2.TypeSIG.PolarAngleDeg
-                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, SybeRio.GoniometerType.TypeSIG)
+                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, RadiantCommon.GoniometerType.TypeSIG)
                 Case Else
                     intensity.AzimuthXAngleDeg = measurementRow.AzimuthXAngleDeg
                     intensity.InclinationAngleDeg = measurementRow.InclinationAngleDeg 'Vector Azimuth to Horizontal Angle
@@ -707,7 +707,7 @@ Class SourceModelClass
             End Select
 
             intensity.DatabaseID = measurementRow.MeasurementID
-            Dim spectrum As SybeRio.SpectrometerMeasurement = New SybeRio.SpectrometerMeasurement
+            Dim spectrum As RadiantCommon.SpectrometerMeasurement = New RadiantCommon.SpectrometerMeasurement
             ' The irradiance blob is expanded in uz12 format over the stored wavelength count and
             ' range.
             spectrum.SetIrradianceArray(CompressedFormat.uz12, measurementRow.SpecIrradiance, measurementRow.SpecNbrWaveLengths, measurementRow.SpecWavelengthBeg, measurementRow.SpecWavelengthEnd)
@@ -738,7 +738,7 @@ Class SourceModelClass
                     Dim gp2 As GoniPosition = New GoniPosition(New PointTypeC(measurementRow.InclinationAngleDeg, measurementRow.AzimuthXAngleDeg))
                     intensity.InclinationAngleDeg = gp2.TypeSIG.AzimuthAngleDeg
                     intensity.AzimuthXAngleDeg = gp2.TypeSIG.PolarAngleDeg
-                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, SybeRio.GoniometerType.TypeSIG)
+                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, RadiantCommon.GoniometerType.TypeSIG)
 
                 Case MachineTypes.NFMS
                     Dim gp As GoniPosition = New GoniPosition(New PointTypeC(measurementRow.InclinationAngleDeg, measurementRow.AzimuthXAngleDeg))
@@ -747,7 +747,7 @@ Class SourceModelClass
                     Dim gp2 As GoniPosition = New GoniPosition(New PointTypeB(-horizotalDeg, VerticalDeg))
                     intensity.InclinationAngleDeg = gp2.TypeSIG.AzimuthAngleDeg
                     intensity.AzimuthXAngleDeg = gp2.TypeSIG.PolarAngleDeg
-                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, SybeRio.GoniometerType.TypeSIG)
+                    intensity.Direction = New Vector(intensity.InclinationAngleDeg * 0.017453292F, intensity.AzimuthXAngleDeg * 0.017453292F, RadiantCommon.GoniometerType.TypeSIG)
                 Case Else
                     intensity.AzimuthXAngleDeg = measurementRow.AzimuthXAngleDeg
                     intensity.InclinationAngleDeg = measurementRow.InclinationAngleDeg 'Vector Azimuth to Horizontal Angle
@@ -755,7 +755,7 @@ Class SourceModelClass
             End Select
 
             intensity.DatabaseID = measurementRow.MeasurementID
-            Dim spectrum As SybeRio.SpectrometerMeasurement = New SybeRio.SpectrometerMeasurement
+            Dim spectrum As RadiantCommon.SpectrometerMeasurement = New RadiantCommon.SpectrometerMeasurement
             spectrum.SetIrradianceArray(CompressedFormat.uz12, measurementRow.SpecIrradiance, measurementRow.SpecNbrWaveLengths, measurementRow.SpecWavelengthBeg, measurementRow.SpecWavelengthEnd)
             spectrum.ExposureTime = measurementRow.SpecExposureTime
             spectrum.MeasurementDateTime = measurementRow.SpecMeasurementDateTime
@@ -814,9 +814,9 @@ Class SourceModelClass
                 End If
             Next ImageRow
             ' Image 2 (red) fills X, image 1 (green) fills Y and image 3 (blue) fills Z.
-            Intensity(SybeRio.MeasurementBase.TristimlusType.TristimulusX) = Red
-            Intensity(SybeRio.MeasurementBase.TristimlusType.TristimulusY) = Green
-            Intensity(SybeRio.MeasurementBase.TristimlusType.TristimulusZ) = Blue
+            Intensity(RadiantCommon.MeasurementBase.TristimlusType.TristimulusX) = Red
+            Intensity(RadiantCommon.MeasurementBase.TristimlusType.TristimulusY) = Green
+            Intensity(RadiantCommon.MeasurementBase.TristimlusType.TristimulusZ) = Blue
             output.Add(Intensity)
         Next
         Return output
@@ -967,17 +967,17 @@ Class SourceModelClass
         encodingKind = SrcAlignRow.ImageType
         Dim rc As Integer
         Dim Handle As Integer
-        Dim ImageState As SybeRio.RiImage20NoLead.ImageType
+        Dim ImageState As RadiantCommon.RiImage20NoLead.ImageType
         ' Encoding 2 is loaded straight to a handle. Other encodings are decompressed first.
         If encodingKind = 2 Then
-            rc = SybeRio.RiImage20NoLead.riStringToHandle(ImageData(0), ImageSize, Handle, 1)
+            rc = RadiantCommon.RiImage20NoLead.riStringToHandle(ImageData(0), ImageSize, Handle, 1)
             If (rc <> 0) Or (Handle = 0) Then
                 RS6and7LuxPerGray = 0
                 Exit Sub
             End If
-            rc = SybeRio.RiImage20NoLead.riGetImageInfo(ImageState, Handle)
+            rc = RadiantCommon.RiImage20NoLead.riGetImageInfo(ImageState, Handle)
         Else
-            rc = SybeRio.RiImage20NoLead.riDecompressImage(ImageData(0), ImageSize, ImageState, Handle)
+            rc = RadiantCommon.RiImage20NoLead.riDecompressImage(ImageData(0), ImageSize, ImageState, Handle)
             If (rc <> 0) Or (Handle = 0) Then
                 RS6and7LuxPerGray = 0
                 Exit Sub
@@ -998,7 +998,7 @@ Class SourceModelClass
         SrcAlignRow = SrcAlignTable.Item(0)
         Dim Illuminance As Double
         Illuminance = SrcAlignRow.LuxIlluminance
-        Dim ImageState As SybeRio.RiImage20NoLead.ImageType
+        Dim ImageState As RadiantCommon.RiImage20NoLead.ImageType
         ' The RS6 pixel scale always comes from the source row. It is re-applied after each
         ' riGetImageInfo call, which overwrites ImageState.
         ImageState.PelsPerMeterX = 1 / SourceInfo.RS6ScaleFactorCol
@@ -1012,24 +1012,24 @@ Class SourceModelClass
         Dim rc As Integer
         Dim Handle As Integer
         If encodingKind = 2 Then
-            rc = SybeRio.RiImage20NoLead.riStringToHandle(ImageData(0), ImageSize, Handle, 1)
+            rc = RadiantCommon.RiImage20NoLead.riStringToHandle(ImageData(0), ImageSize, Handle, 1)
             If (rc <> 0) Or (Handle = 0) Then
                 RS6and7LuxPerGray = 0
                 Exit Sub
             End If
-            rc = SybeRio.RiImage20NoLead.riGetImageInfo(ImageState, Handle)
+            rc = RadiantCommon.RiImage20NoLead.riGetImageInfo(ImageState, Handle)
             ImageState.PelsPerMeterX = 1 / SourceInfo.RS6ScaleFactorCol
             ImageState.PelsPerMeterY = 1 / SourceInfo.RS6ScaleFactorRow
         Else
-            rc = SybeRio.RiImage20NoLead.riDecompressImage(ImageData(0), ImageSize, ImageState, Handle)
+            rc = RadiantCommon.RiImage20NoLead.riDecompressImage(ImageData(0), ImageSize, ImageState, Handle)
             If (rc <> 0) Or (Handle = 0) Then
                 RS6and7LuxPerGray = 0
                 Exit Sub
             End If
             ' Values are calculated on the handle before riGetImageInfo reads them back. The RS7
             ' path does not make this call.
-            rc = SybeRio.RiImage20NoLead.riCalcImageValues(Handle)
-            If SybeRio.RiImage20NoLead.riGetImageInfo(ImageState, Handle) <> 0 Then
+            rc = RadiantCommon.RiImage20NoLead.riCalcImageValues(Handle)
+            If RadiantCommon.RiImage20NoLead.riGetImageInfo(ImageState, Handle) <> 0 Then
                 RS6and7LuxPerGray = 0
                 Exit Sub
             End If
@@ -1042,7 +1042,7 @@ Class SourceModelClass
         RS6and7LuxPerGray = CalcRS6and7LuxPerGray(Illuminance, ImageState, calImageDistanceMM)
     End Sub
 
-    Friend Function CalcRS6and7LuxPerGray(ByVal Illuminance As Double, ByVal ImageInfo As SybeRio.RiImage20NoLead.ImageType, ByVal PhotometerDistance As Double) As Double
+    Friend Function CalcRS6and7LuxPerGray(ByVal Illuminance As Double, ByVal ImageInfo As RadiantCommon.RiImage20NoLead.ImageType, ByVal PhotometerDistance As Double) As Double
         ' The plain And evaluates all three tests. On zero illuminance, a non-positive distance or
         ' a zero pel total, the current RS6and7LuxPerGray is returned unchanged, so the caller's
         ' earlier value survives. PelsPerMeterX/Y of zero is not checked.

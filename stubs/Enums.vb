@@ -1,7 +1,6 @@
 ' Stand-in for the maker's RadiantCommon library: the enums the code names. Small working
 ' replacement written from the callers in src/. The code uses members from several naming
-' generations (SybeRio and RadiantCommon are one library here); members that mean the same thing
-' share one value, so a value written under one name reaches the branch tested under another.
+' generations; members that mean the same thing share one value, so a value written under one name reaches the branch tested under another.
 
 Namespace RadiantCommon
 
