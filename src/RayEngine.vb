@@ -2237,7 +2237,7 @@ Partial Public Class RayEngine
             ' queue runs out.
             mNextInclinationStepToCreate += 1
 
-        Loop While mNextInclinationStepToCreate < mRange.AnalysisInclinationNbrSteps And mRayQueue.Count < 5000000
+        Loop While mNextInclinationStepToCreate < mRange.AnalysisInclinationNbrSteps And mRayQueue.Count < MAX_RAYS
         ' Force processing of messages so cancel button functions
         Application.DoEvents()
 
