@@ -103,6 +103,11 @@ Public Class RayWriterMultiple
             mBinaryReader = New IO.BinaryReader(mFileStream)
             mBinaryWriter = New IO.BinaryWriter(mFileStream)
         End Sub
+
+        Public Sub CloseAndDelete()
+            mFileStream.Close()
+            IO.File.Delete(mTempFileName)
+        End Sub
     End Class
 
     ''' <summary>
@@ -389,19 +394,11 @@ Public Class RayWriterMultiple
 
         Return eReturnVals.RV_Success
         Finally
-            releaseTempFiles(rayCountInfo)
+            For Each info As cRayCountInfo In rayCountInfo
+                If info IsNot Nothing Then info.CloseAndDelete()
+            Next
         End Try
     End Function
-
-    Private Shared Sub releaseTempFiles(ByVal rayCountInfo() As cRayCountInfo)
-        For Each info As cRayCountInfo In rayCountInfo
-            If info IsNot Nothing AndAlso info.mFileStream IsNot Nothing Then
-                Dim tempFileName As String = info.mFileStream.Name
-                info.mFileStream.Close()
-                IO.File.Delete(tempFileName)
-            End If
-        Next
-    End Sub
 
     ''' <summary>
     ''' Reads one record back from a temp file. The layout is six Singles for position and
