@@ -606,6 +606,7 @@ Public Class FarFieldGenerator
             rearwardMeasurementID = getRearwardRadarID(numberOfRays, numberOfSmooths, onOrAfterDateTime)
 
             rsReader.Close()
+            ThisTransaction.Commit()
             ' The connection is closed only when this call opened it.
             If iOpenedConnection Then
                 gSourceModel.connection.Close()
@@ -620,6 +621,8 @@ Public Class FarFieldGenerator
         If rsReader IsNot Nothing AndAlso rsReader.IsClosed = False Then
             rsReader.Close()
         End If
+        ThisTransaction.Dispose()
+        command.Dispose()
 
         If iOpenedConnection Then
             gSourceModel.connection.Close()
@@ -663,6 +666,8 @@ Public Class FarFieldGenerator
 
             measurementID = Nothing
         End Try
+        ThisTransaction.Dispose()
+        command.Dispose()
 
         If iOpenedConnection Then
             gSourceModel.connection.Close()

@@ -3475,7 +3475,7 @@ CreateRaytraceLUT:
         ' Read may return fewer bytes than requested, so reading repeats until all bytes arrive or
         ' the stream ends.
         Do
-            singleread = unCompStream.Read(retarray, offset, outlen)
+            singleread = unCompStream.Read(retarray, offset, outlen - offset)
             offset += singleread
         Loop While singleread > 0 And offset < outlen
         Return retarray
